@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMain As MenuStrip
+    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TableMain As TableLayoutPanel
+    Friend WithEvents RXbuffer As RichTextBox
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TableMacroBurttons As TableLayoutPanel
+    Friend WithEvents CocnfigureToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SoundToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuN3FJPConfig As ToolStripMenuItem
+    Friend WithEvents LoggerSelectionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TenxLoggerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents N3FJPToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuBackGroundColor As ToolStripMenuItem
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents ControlToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TXToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RXToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AbortToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+    Friend WithEvents RTTYSpeedToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ResyncWaterfallToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents cboShift As ToolStripComboBox
+    Friend WithEvents mnuCTXPopupText As ContextMenuStrip
+    Friend WithEvents mnuSelectedText As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents SendToCounty As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents SendToClipboardToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents mnuLogContact As ToolStripMenuItem
+    Friend WithEvents PersonalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ContentsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents FontToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ForegroundCOlorToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents BackgroundColorToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents CutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents SelectAllToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteAllToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents cboBankNames As ComboBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblMode As System.Windows.Forms.Label
+    Friend WithEvents btnSplit As System.Windows.Forms.Button
+    Friend WithEvents btnAEQB As System.Windows.Forms.Button
+    Friend WithEvents btnSwap As System.Windows.Forms.Button
+    Friend WithEvents btnBEQA As System.Windows.Forms.Button
+    Friend WithEvents btn17M As System.Windows.Forms.Button
+    Friend WithEvents btn70cm As System.Windows.Forms.Button
+    Friend WithEvents btn125M As System.Windows.Forms.Button
+    Friend WithEvents btn20M As System.Windows.Forms.Button
+    Friend WithEvents btn30M As System.Windows.Forms.Button
+    Friend WithEvents btn2M As System.Windows.Forms.Button
+    Friend WithEvents btn6M As System.Windows.Forms.Button
+    Friend WithEvents btn40M As System.Windows.Forms.Button
+    Friend WithEvents btn60M As System.Windows.Forms.Button
+    Friend WithEvents btn10M As System.Windows.Forms.Button
+    Friend WithEvents btn12M As System.Windows.Forms.Button
+    Friend WithEvents btn80M As System.Windows.Forms.Button
+    Friend WithEvents btn160M As System.Windows.Forms.Button
+    Friend WithEvents btn15M As System.Windows.Forms.Button
+    Friend WithEvents RadioControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfigureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RevisionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents lblCallsign As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents lblName As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents lblRST As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents lblSpcNum As Label
+    Friend WithEvents mnuUpdate As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripSeparator
+    Friend WithEvents mnuMacro11 As ToolStripMenuItem
+    Friend WithEvents mnuMacro12 As ToolStripMenuItem
+    Friend WithEvents mnuMacro13 As ToolStripMenuItem
+    Friend WithEvents mnuMacro14 As ToolStripMenuItem
+    Friend WithEvents mnuMacro15 As ToolStripMenuItem
+    Friend WithEvents mnuMacro16 As ToolStripMenuItem
+    Friend WithEvents mnuMacro17 As ToolStripMenuItem
+    Friend WithEvents mnuMacro18 As ToolStripMenuItem
+    Friend WithEvents mnuMacro19 As ToolStripMenuItem
+    Friend WithEvents mnuMacro20 As ToolStripMenuItem
+    Friend WithEvents cboBankNames_sub As ComboBox
+    Friend WithEvents FieldTimer As Timer
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents ToolStripMenuItem7 As ToolStripSeparator
+    Friend WithEvents HideUpperMacroBarToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HideLowerMacroBarToolStripMenuItem As ToolStripMenuItem
+End Class
