@@ -673,6 +673,7 @@ Public Class rigAPI
             polltimer.Stop()
             rig_close(RIG_P)
             rig_cleanup(RIG_P)
+            RIG_P = IntPtr.Zero
             Connected = False
         Catch ex As Exception
             fstate = False
@@ -805,9 +806,11 @@ Public Class rigAPI
 
         Else
             fstate = False
-            ' On failure the handle is closed and freed before returning.
+            ' On failure the handle is closed and freed before returning, and dropped so that a
+            ' later close() does not free it again.
             rig_close(RIG_P)
             rig_cleanup(RIG_P)
+            RIG_P = IntPtr.Zero
             System.Windows.Forms.MessageBox.Show("rig_open: error =  " & RIG_RESULT.ToString & Chr(10) & GetErrorMessage(RIG_RESULT))
         End If
 
