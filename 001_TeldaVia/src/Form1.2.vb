@@ -5,7 +5,7 @@ Imports TeldaVia.globalstuff
 Partial Public Class Form1
     Inherits Form
 
-    Public WithEvents Rig As rigapi.rigAPI
+    Public WithEvents Rig As New rigapi.rigAPI(Application.ProductName)
     Public WithEvents PSKReproter As PSKReporterNET.clsPSKReporter
 
 
@@ -103,7 +103,7 @@ Partial Public Class Form1
         End Set
     End Property
 
-    Public WithEvents N3FJPLog As N3FJP.N3FJP.ClsN3FJP
+    Public WithEvents N3FJPLog As New N3FJP.N3FJP.ClsN3FJP(Application.ProductName)
 
     Public WithEvents Wf As FrmWaterFall
 

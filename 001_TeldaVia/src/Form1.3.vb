@@ -11,13 +11,12 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim isSending As Boolean = False
-    Dim Rig As New rigAPI(Application.ProductName)
     Dim ftp As New FTPclient
     ''' <summary>
     ''' One slot per sub channel window, indexes 0 to 7.
     ''' </summary>
-    Dim frmChannelEnable(7) As Boolean
-    Dim frmChannels(7) As FrmSubChannel
+    Friend frmChannelEnable(7) As Boolean
+    Friend frmChannels(7) As FrmSubChannel
     ''' <summary>
     ''' Buttons 0 to 9 use the main bank and F1 to F10; buttons 10 to 19 use the sub bank and
     ''' Shift-F1 to Shift-F10.
@@ -64,10 +63,9 @@ Partial Public Class Form1
 
     Private ProcessingMacro As Boolean = False
     Private currWord() As String = {" ", " ", " "}
-    Dim N3FJPLog As New N3FJP.N3FJP.ClsN3FJP(Application.ProductName)
 
     Private mSerialNumber As Boolean = False
-    Dim appenabled As Boolean = False
+    Friend appenabled As Boolean = False
 
     Dim FirstRun As Boolean = True
 
@@ -312,6 +310,48 @@ Partial Public Class Form1
 
         End Set
     End Property
+
+    ''' <summary>
+    ''' Echo test (admin command 0, 4): the keyer sends the byte back.
+    ''' </summary>
+    Private Function WinKeyTest() As Boolean
+        Try
+            WinKey.DiscardInBuffer()
+            WinKey.ReadTimeout = 1000
+            WinKey.Write(New Byte() {&H0, &H4, &H55}, 0, 3)
+            Return WinKey.ReadByte() = &H55
+        Catch ex As TimeoutException
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Host open (admin command 0, 2): the keyer answers with its firmware version, e.g. 31.
+    ''' </summary>
+    Private Function WinKeyOpen() As Boolean
+        Try
+            WinKey.DiscardInBuffer()
+            WinKey.ReadTimeout = 1000
+            WinKey.Write(New Byte() {&H0, &H2}, 0, 2)
+            wk_majorversion = WinKey.ReadByte()
+            wk_minorversion = 0
+            wk_chiptype = wk_majorversion \ 10
+            wk_chipname = "WK" & wk_chiptype.ToString & " "
+            Return True
+        Catch ex As TimeoutException
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Host close (admin command 0, 3), then the port is closed.
+    ''' </summary>
+    Private Sub WinKeyClose()
+        If WinKey.IsOpen Then
+            WinKey.Write(New Byte() {&H0, &H3}, 0, 2)
+            WinKey.Close()
+        End If
+    End Sub
 
     Private Sub WinKeyWriteDefaults()
 

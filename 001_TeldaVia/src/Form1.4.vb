@@ -574,5 +574,89 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub SendToState(data As String)
+        OPState = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.STATE, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToGrid(data As String)
+        opGrid = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.GRID, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToTenTen(data As String)
+        opTenTen = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.TENTEN, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToFDSect(data As String)
+        opSection = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.SECTION, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToFDClass(data As String)
+        opClass = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.CLASS, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToSerailNumber(data As String)
+        opSerialNum = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.SERIALNOR, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToCheck(data As String)
+        opCheck = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.CHECK, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    Private Sub SendToCQZone(data As String)
+        opZone = data
+        If N3FJPLog.Enabled Then
+            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.CQZONE, data)
+        Else
+            UpdateTenxLogger()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sends the contact's fields to the Tenx logger as one datagram of FIELD:value@ commands.
+    ''' </summary>
+    Private Sub UpdateTenxLogger()
+        If TenxLoggerActive = False Then Return
+        Dim fields As String = "CALL:" & Callsign & "@NAME:" & OpName & "@RSTR:" & RSTR & "@RSTS:" & rsts &
+            "@STATE:" & OPState & "@COUNTY:" & opcounty & "@GRID:" & opGrid & "@TENTEN:" & opTenTen &
+            "@SECTION:" & opSection & "@CLASS:" & opClass & "@SERIAL:" & opSerialNum & "@CHECK:" & opCheck &
+            "@CQZONE:" & opZone & "@"
+        Dim data() As Byte = System.Text.Encoding.ASCII.GetBytes(fields)
+        LoggerClient.Send(data, data.Length, MySettings.TenxHost, MySettings.TenxPort)
+    End Sub
 
 End Class

@@ -3,9 +3,15 @@
 Namespace PSKReporterNET
 
     ''' <summary>
-    ''' The receiving station that makes the reports.
+    ''' The receiving station that makes the reports. The reporter reports as the one made last.
     ''' </summary>
     Public Class LocalInfo
+        Friend Shared Current As New LocalInfo
+
+        Public Sub New()
+            Current = Me
+        End Sub
+
         Public Callsign As String = ""
         Public Grid As String = ""
         Public Antenna As String = ""
@@ -23,7 +29,11 @@ Namespace PSKReporterNET
         ''' <summary>
         ''' Who reports: callsign, locator, antenna and program.
         ''' </summary>
-        Public Station As New LocalInfo
+        Private ReadOnly Property Station As LocalInfo
+            Get
+                Return LocalInfo.Current
+            End Get
+        End Property
 
         ''' <summary>
         ''' Raised with True when reporting starts and False when it stops.
