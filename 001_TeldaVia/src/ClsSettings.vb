@@ -232,8 +232,10 @@ Public Class ClsSettings
             MacroDef(1, xi) = ""
         Next
 
-        ' Conversion runs on first use and whenever the loaded file still holds True.
+        ' Conversion runs on first use and whenever the loaded file still holds True. ImportOldXML
+        ' writes through MySettings, so that is this instance while it imports.
         If RequiresConvert Then
+            MySettings = Me
             Call ImportOldXML()
         End If
 

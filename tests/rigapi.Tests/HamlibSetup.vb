@@ -50,15 +50,17 @@ Public Module HamlibSetup
 
     ''' <summary>
     ''' Runs act while a WinForms timer on this thread hands each modal window that opens to
-    ''' answer (which closes it), and returns the texts of the message boxes it closed.
+    ''' answer once (which closes it), and returns the texts of the message boxes it closed.
     ''' </summary>
     Public Function WithModals(act As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
+        Dim answered As New HashSet(Of Form)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If Not f.Modal Then Continue For
+                                   If Not f.Modal OrElse answered.Contains(f) Then Continue For
                                    If answer IsNot Nothing AndAlso Not f.GetType.FullName.Contains("MessageBox") Then
+                                       answered.Add(f)
                                        answer(f)
                                    Else
                                        seen.Add(MessageText(f))
