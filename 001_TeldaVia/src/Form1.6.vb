@@ -8,6 +8,11 @@ Partial Public Class Form1
     Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         appenabled = True
         CboShift_SelectedIndexChanged(cboShift, EventArgs.Empty)
+        StartMacros()
+        ' The frequency and mode stored when the radio was last switched off.
+        lblFreq.Text = (MySettings.RigFrequency / 1000000).ToString("0.000000")
+        lblMode.Text = MySettings.RigMode
+        HideRigControlBarToolStripMenuItem.Checked = MySettings.HideRigControlBar
         Timer1.Start()
     End Sub
 

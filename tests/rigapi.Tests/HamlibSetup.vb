@@ -43,8 +43,10 @@ Public Module HamlibSetup
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "icomradios.csv"), Drive & "/hamlib/icomradios.csv", True)
     End Sub
 
+    ''' <summary>
+    ''' Always made anew: with MONO_IOMAP the literal name and the folder path look alike to File.
+    ''' </summary>
     Private Sub Link(target As String)
-        If File.Exists(target) Then Return
         Process.Start("ln", "-sf /usr/bin/rigctl """ & target & """").WaitForExit()
     End Sub
 

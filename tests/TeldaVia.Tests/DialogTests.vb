@@ -1,0 +1,99 @@
+Imports TeldaVia
+
+Public Class DialogTests
+
+    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    Sub SoundDialogListsDevicesAndAcceptGoesToTheEngine()
+        OnUi(Sub()
+                 StartProgram()
+                 Dim listed As String = ""
+                 WithModals(Sub() Main.SoundToolStripMenuItem.PerformClick(),
+                            Sub(f)
+                                Dim devIn = Find(Of ComboBox)(f, "cboDeviceIn")
+                                listed = String.Join(",", devIn.Items.Cast(Of String))
+                                devIn.SelectedIndex = 0
+                                Find(Of ComboBox)(f, "cboDeviceOut").SelectedIndex = 0
+                                Find(Of ComboBox)(f, "cboComport").SelectedItem = "NONE"
+                                Find(Of CheckBox)(f, "cbDTR").Checked = True
+                                Find(Of Button)(f, "btnAccept").PerformClick()
+                            End Sub)
+                 Assert.Equal("Stand-in Capture", listed)
+                 Assert.Equal("Stand-in Capture", MySettings.DeviceInName)
+                 Assert.True(MySettings.ComPortDTR)
+                 Assert.Equal("0,0", Main.Wf.mm.strSoundID)
+                 Assert.Equal(1, Main.Wf.mm.bPTTLines(1))
+             End Sub)
+    End Sub
+
+    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    Sub TenxDialogRefusesANonNumericPortAndStoresAGoodOne()
+        OnUi(Sub()
+                 StartProgram()
+                 Dim shownHost As String = ""
+                 Dim msgs = WithModals(Sub() Main.TenxLoggerClientToolStripMenuItem.PerformClick(),
+                                       Sub(f)
+                                           shownHost = Find(Of TextBox)(f, "edHost").Text
+                                           Find(Of TextBox)(f, "edPort").Text = "abc"
+                                           Find(Of Button)(f, "btnOK").PerformClick()
+                                           Assert.Equal(8888, MySettings.TenxPort)
+                                           Find(Of TextBox)(f, "edPort").Text = "9999"
+                                           Find(Of Button)(f, "btnOK").PerformClick()
+                                       End Sub)
+                 Assert.Equal("localhost", shownHost)
+                 Assert.Equal({"Port numebrmust be an integer value"}, msgs)
+                 Assert.Equal(9999, MySettings.TenxPort)
+             End Sub)
+    End Sub
+
+    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    Sub RigSetupRefusesAnAnchorOver450MHzAndStoresBandsAndAnchors()
+        OnUi(Sub()
+                 StartProgram()
+                 Dim msgs = WithModals(Sub() Main.ConfigureToolStripMenuItem.PerformClick(),
+                                       Sub(f)
+                                           If f.Name = "FrmRigSetup" Then
+                                               Dim psk20 = Find(Of TextBox)(f, "PSK20")
+                                               Assert.Equal("14.07", psk20.Text)
+                                               psk20.Text = "500"
+                                               Raise(psk20, "OnLeave")
+                                               Assert.Equal("", psk20.Text)
+                                               psk20.Text = "14.071"
+                                               Find(Of Button)(f, "btnBandButtons").PerformClick()
+                                               Find(Of Button)(f, "Button1").PerformClick()
+                                           Else
+                                               Find(Of CheckBox)(f, "cb60M").Checked = False
+                                               Find(Of Button)(f, "btnOK").PerformClick()
+                                           End If
+                                       End Sub)
+                 Assert.Equal({"Frequency value must be a decimal number < 450 Mhz"}, msgs)
+                 Assert.Equal(14.071, MySettings.AnchorFreqPSK(5))
+                 Assert.False(MySettings.BandbuttonsEnable(2))
+                 Assert.True(MySettings.BandbuttonsEnable(3))
+             End Sub)
+    End Sub
+
+    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    Sub PersonalAndN3fjpDialogsShowAndStoreTheirValues()
+        OnUi(Sub()
+                 StartProgram()
+                 WithModals(Sub() Main.PersonalToolStripMenuItem.PerformClick(),
+                            Sub(f)
+                                Assert.Equal("N0CALL", Find(Of TextBox)(f, "txtCallsign").Text)
+                                Dim qth = Find(Of TextBox)(f, "txtQTH")
+                                qth.Text = "Springfield"
+                                Raise(qth, "OnLeave")
+                                f.Close()
+                            End Sub)
+                 Assert.Equal("Springfield", MySettings.QTH)
+                 WithModals(Sub() Main.mnuN3FJPConfig.PerformClick(),
+                            Sub(f)
+                                Find(Of TextBox)(f, "txtPort").Text = "1234"
+                                Find(Of CheckBox)(f, "cbAutoTab").Checked = True
+                                Find(Of Button)(f, "btnOK").PerformClick()
+                            End Sub)
+                 Assert.Equal(1234, Main.N3FJPLog.Port)
+                 Assert.True(Main.N3FJPLog.AutoTab)
+             End Sub)
+    End Sub
+
+End Class

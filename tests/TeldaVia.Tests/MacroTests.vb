@@ -1,0 +1,125 @@
+Imports System.IO
+Imports TeldaVia
+
+Public Class MacroTests
+
+    Private Shared Function MacroButton(i As Integer) As Button
+        Return Main.TableMacroBurttons.Controls.OfType(Of Button).First(Function(b) CInt(b.Tag) = i)
+    End Function
+
+    Private Shared Sub Click(b As Button)
+        Raise(b, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+    End Sub
+
+    Private Shared Function Echoed(text As String) As Boolean
+        Return WaitFor(Function() Main.RXbuffer.Text.Contains(text) AndAlso Main.Wf.lblTXRXStatus.Text = "RX", 8000)
+    End Function
+
+    <Fact>
+    Sub AMacroFromItsButtonMenuAndKeyGoesOutAndComesBack()
+        OnUi(Sub()
+                 StartProgram()
+                 MySettings.MacroSelectedBank = 0
+                 MySettings.MacroDef(0, 0) = "CQ"
+                 MySettings.MacroDef(1, 0) = "<TX>CQ de <MYCALL><RX>"
+                 Main.StartMacros()
+                 Assert.Equal("CQ", MacroButton(0).Text)
+                 Assert.Equal("CQ", Main.mnuMacro1.Text)
+
+                 Click(MacroButton(0))
+                 Assert.True(Echoed("CQ de N0CALL"))
+                 Main.RXbuffer.Clear()
+                 Main.mnuMacro1.PerformClick()
+                 Assert.True(Echoed("CQ de N0CALL"))
+                 Main.RXbuffer.Clear()
+                 Raise(Main, "OnKeyDown", New KeyEventArgs(Keys.F1))
+                 Assert.True(Echoed("CQ de N0CALL"))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub LogClearEmptiesFieldsAndBuffersWhenTheTransmissionEnds()
+        OnUi(Sub()
+                 StartProgram()
+                 Main.Callsign = "K1ABC"
+                 Main.RXbuffer.Text = "old text"
+                 MySettings.MacroDef(1, 1) = "<TX>TU<LOGCLEAR><RX>"
+                 MySettings.MacroSelectedBank = 0
+                 Click(MacroButton(1))
+                 Assert.True(WaitFor(Function() Main.Wf.lblTXRXStatus.Text = "RX" AndAlso Main.Callsign = "", 8000))
+                 Assert.Equal("", Main.txtBuffer.Text)
+                 Assert.DoesNotContain("old text", Main.RXbuffer.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub AMissingFileShowsItsErrorAndSendsNothing()
+        OnUi(Sub()
+                 StartProgram()
+                 MySettings.MacroDef(1, 2) = "<FILE>/nonexistent/cw.txt"
+                 MySettings.MacroSelectedBank = 0
+                 ' The program's own CustomMessageBox is closed like a message box; its title is kept.
+                 Assert.Equal({"File Error"}, WithModals(Sub() Click(MacroButton(2))))
+                 Assert.Equal(0, Main.Wf.mm.wBufferCount)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub BanksRenameTheButtonsAndExportImportBringsTheMacrosBack()
+        OnUi(Sub()
+                 StartProgram()
+                 MySettings.MacroDef(0, 13) = "Bank1 B3"
+                 MySettings.MacroDef(1, 13) = "text 13"
+                 Main.cboBankNames.SelectedIndex = 1
+                 Assert.Equal(1, MySettings.MacroSelectedBank)
+                 Assert.Equal("Bank1 B3", MacroButton(3).Text)
+
+                 Dim file1 = Path.GetTempFileName()
+                 Main.ExportMacros(file1)
+                 MySettings.MacroDef(0, 13) = "changed"
+                 MySettings.MacroBankNames(1) = "changed"
+                 Main.ImportMacros(file1)
+                 Assert.Equal("Bank1 B3", MySettings.MacroDef(0, 13))
+                 Assert.Equal("text 13", MySettings.MacroDef(1, 13))
+                 Assert.NotEqual("changed", MySettings.MacroBankNames(1))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub AutoCqSendsEachIntervalAndStopsOnAKey()
+        OnUi(Sub()
+                 StartProgram()
+                 MySettings.MacroDef(1, 5) = "<TX>AUTO CQ<RX>"
+                 MySettings.AutoCQMacro = 5
+                 MySettings.AutoCQInterval = 2
+                 Main.RXbuffer.Clear()
+                 Main.ActivateAutoCQToolStripMenuItem.PerformClick()
+                 Assert.True(Main.AutoCQEnable)
+                 Assert.True(Echoed("AUTO CQ"))
+                 Main.RXbuffer.Clear()
+                 Assert.True(Echoed("AUTO CQ"))
+                 Raise(Main.txtBuffer, "OnKeyPress", New KeyPressEventArgs("x"c))
+                 Assert.False(Main.AutoCQEnable)
+                 Assert.False(Main.AutoCQTimer.Enabled)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub ViewMenusChangeWhatTheyNameAndSurviveARestart()
+        OnUi(Sub()
+                 StartProgram()
+                 Dim shown = MySettings.ShowMacroMenu
+                 Main.ShowMacroMenuToolStripMenuItem.PerformClick()
+                 Assert.Equal(Not shown, Main.mnuMacro.Visible)
+                 Dim hidden = MySettings.HideGainPanel
+                 Main.HideGainsPanelToolStripMenuItem.PerformClick()
+                 Assert.Equal(hidden, Main.Wf.TableLayoutGain.Visible)
+                 Main.HideUpperMacroBarToolStripMenuItem.PerformClick()
+                 Assert.False(MacroButton(0).Visible)
+                 StartProgram()
+                 Assert.Equal(Not shown, MySettings.ShowMacroMenu)
+                 Assert.Equal(Not hidden, MySettings.HideGainPanel)
+             End Sub)
+    End Sub
+
+End Class
