@@ -574,76 +574,55 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub SendToState(data As String)
-        OPState = data
+    ''' <summary>
+    ''' A contact field goes to N3FJP when it is enabled, else with the others to the Tenx logger.
+    ''' </summary>
+    Private Sub SendFieldToLogger(field As N3FJP.N3FJP.ClsN3FJP.EnuFields, data As String)
         If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.STATE, data)
+            N3FJPLog.UpdateLogField(field, data)
         Else
             UpdateTenxLogger()
         End If
+    End Sub
+
+    Private Sub SendToState(data As String)
+        OPState = data
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.STATE, data)
     End Sub
 
     Private Sub SendToGrid(data As String)
         opGrid = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.GRID, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.GRID, data)
     End Sub
 
     Private Sub SendToTenTen(data As String)
         opTenTen = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.TENTEN, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.TENTEN, data)
     End Sub
 
     Private Sub SendToFDSect(data As String)
         opSection = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.SECTION, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.SECTION, data)
     End Sub
 
     Private Sub SendToFDClass(data As String)
         opClass = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.CLASS, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.CLASS, data)
     End Sub
 
     Private Sub SendToSerailNumber(data As String)
         opSerialNum = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.SERIALNOR, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.SERIALNOR, data)
     End Sub
 
     Private Sub SendToCheck(data As String)
         opCheck = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.CHECK, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.CHECK, data)
     End Sub
 
     Private Sub SendToCQZone(data As String)
         opZone = data
-        If N3FJPLog.Enabled Then
-            N3FJPLog.UpdateLogField(N3FJP.N3FJP.ClsN3FJP.EnuFields.CQZONE, data)
-        Else
-            UpdateTenxLogger()
-        End If
+        SendFieldToLogger(N3FJP.N3FJP.ClsN3FJP.EnuFields.CQZONE, data)
     End Sub
 
     ''' <summary>
