@@ -11,14 +11,16 @@ Public Class MacroTests
         Raise(b, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
     End Sub
 
-    Private Shared Function Echoed(text As String) As Boolean
-        Return WaitFor(Function() Main.RXbuffer.Text.Contains(text) AndAlso Main.Wf.lblTXRXStatus.Text = "RX", 8000)
-    End Function
+    Private Shared Sub AssertEchoed(text As String)
+        Assert.True(WaitFor(Function() Main.RXbuffer.Text.Contains(text) AndAlso Main.Wf.lblTXRXStatus.Text = "RX", 8000),
+                    "RX: [" & Main.RXbuffer.Text & "] " & Main.Wf.lblTXRXStatus.Text & " mode " & Main.Wf.cboMode.Text & " queued " & Main.Wf.mm.wBufferCount)
+    End Sub
 
     <Fact>
     Sub AMacroFromItsButtonMenuAndKeyGoesOutAndComesBack()
         OnUi(Sub()
                  StartProgram()
+                 MySettings.Callsign = "N0CALL"
                  MySettings.MacroSelectedBank = 0
                  MySettings.MacroDef(0, 0) = "CQ"
                  MySettings.MacroDef(1, 0) = "<TX>CQ de <MYCALL><RX>"
@@ -27,13 +29,15 @@ Public Class MacroTests
                  Assert.Equal("CQ", Main.mnuMacro1.Text)
 
                  Click(MacroButton(0))
-                 Assert.True(Echoed("CQ de N0CALL"))
+                 AssertEchoed("CQ de N0CALL")
                  Main.RXbuffer.Clear()
+                 ' The Macros menu is shown only when the view asks for it.
+                 Main.ShowMacroMenu = True
                  Main.mnuMacro1.PerformClick()
-                 Assert.True(Echoed("CQ de N0CALL"))
+                 AssertEchoed("CQ de N0CALL")
                  Main.RXbuffer.Clear()
                  Raise(Main, "OnKeyDown", New KeyEventArgs(Keys.F1))
-                 Assert.True(Echoed("CQ de N0CALL"))
+                 AssertEchoed("CQ de N0CALL")
              End Sub)
     End Sub
 
@@ -95,9 +99,9 @@ Public Class MacroTests
                  Main.RXbuffer.Clear()
                  Main.ActivateAutoCQToolStripMenuItem.PerformClick()
                  Assert.True(Main.AutoCQEnable)
-                 Assert.True(Echoed("AUTO CQ"))
+                 AssertEchoed("AUTO CQ")
                  Main.RXbuffer.Clear()
-                 Assert.True(Echoed("AUTO CQ"))
+                 AssertEchoed("AUTO CQ")
                  Raise(Main.txtBuffer, "OnKeyPress", New KeyPressEventArgs("x"c))
                  Assert.False(Main.AutoCQEnable)
                  Assert.False(Main.AutoCQTimer.Enabled)
