@@ -2,7 +2,7 @@ Imports TeldaVia
 
 Public Class DialogTests
 
-    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    <Fact>
     Sub SoundDialogListsDevicesAndAcceptGoesToTheEngine()
         OnUi(Sub()
                  StartProgram()
@@ -25,38 +25,42 @@ Public Class DialogTests
              End Sub)
     End Sub
 
-    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    <Fact>
     Sub TenxDialogRefusesANonNumericPortAndStoresAGoodOne()
         OnUi(Sub()
                  StartProgram()
                  Dim shownHost As String = ""
+                 Dim portAfterRefusal As Integer
                  Dim msgs = WithModals(Sub() Main.TenxLoggerClientToolStripMenuItem.PerformClick(),
                                        Sub(f)
                                            shownHost = Find(Of TextBox)(f, "edHost").Text
                                            Find(Of TextBox)(f, "edPort").Text = "abc"
                                            Find(Of Button)(f, "btnOK").PerformClick()
-                                           Assert.Equal(8888, MySettings.TenxPort)
+                                           portAfterRefusal = MySettings.TenxPort
                                            Find(Of TextBox)(f, "edPort").Text = "9999"
                                            Find(Of Button)(f, "btnOK").PerformClick()
                                        End Sub)
                  Assert.Equal("localhost", shownHost)
+                 Assert.Equal(8888, portAfterRefusal)
                  Assert.Equal({"Port numebrmust be an integer value"}, msgs)
                  Assert.Equal(9999, MySettings.TenxPort)
              End Sub)
     End Sub
 
-    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    <Fact>
     Sub RigSetupRefusesAnAnchorOver450MHzAndStoresBandsAndAnchors()
         OnUi(Sub()
                  StartProgram()
+                 Dim shown As String = ""
+                 Dim afterRefusal As String = Nothing
                  Dim msgs = WithModals(Sub() Main.ConfigureToolStripMenuItem.PerformClick(),
                                        Sub(f)
                                            If f.Name = "FrmRigSetup" Then
                                                Dim psk20 = Find(Of TextBox)(f, "PSK20")
-                                               Assert.Equal("14.07", psk20.Text)
+                                               shown = psk20.Text
                                                psk20.Text = "500"
                                                Raise(psk20, "OnLeave")
-                                               Assert.Equal("", psk20.Text)
+                                               afterRefusal = psk20.Text
                                                psk20.Text = "14.071"
                                                Find(Of Button)(f, "btnBandButtons").PerformClick()
                                                Find(Of Button)(f, "Button1").PerformClick()
@@ -65,6 +69,8 @@ Public Class DialogTests
                                                Find(Of Button)(f, "btnOK").PerformClick()
                                            End If
                                        End Sub)
+                 Assert.Equal("14.07", shown)
+                 Assert.Equal("", afterRefusal)
                  Assert.Equal({"Frequency value must be a decimal number < 450 Mhz"}, msgs)
                  Assert.Equal(14.071, MySettings.AnchorFreqPSK(5))
                  Assert.False(MySettings.BandbuttonsEnable(2))
@@ -72,18 +78,21 @@ Public Class DialogTests
              End Sub)
     End Sub
 
-    <Fact(Skip:="Hangs under dotnet test on Mono (nested modal dialogs); open in the Part 3 issue")>
+    <Fact>
     Sub PersonalAndN3fjpDialogsShowAndStoreTheirValues()
         OnUi(Sub()
                  StartProgram()
+                 MySettings.Callsign = "N0CALL"
+                 Dim shownCall As String = ""
                  WithModals(Sub() Main.PersonalToolStripMenuItem.PerformClick(),
                             Sub(f)
-                                Assert.Equal("N0CALL", Find(Of TextBox)(f, "txtCallsign").Text)
+                                shownCall = Find(Of TextBox)(f, "txtCallsign").Text
                                 Dim qth = Find(Of TextBox)(f, "txtQTH")
                                 qth.Text = "Springfield"
                                 Raise(qth, "OnLeave")
                                 f.Close()
                             End Sub)
+                 Assert.Equal("N0CALL", shownCall)
                  Assert.Equal("Springfield", MySettings.QTH)
                  WithModals(Sub() Main.mnuN3FJPConfig.PerformClick(),
                             Sub(f)

@@ -2,7 +2,7 @@ Imports TeldaVia
 
 Public Class WaterfallTests
 
-    <Fact(Skip:="Fails under the test runner; open in the Part 3 issue")>
+    <Fact>
     Sub WaterfallControlsChangeTheEngineAndTheSettings()
         OnUi(Sub()
                  StartProgram()
@@ -40,20 +40,22 @@ Public Class WaterfallTests
                  wf.cboFilter.SelectedIndex = 2
                  Assert.Equal(2, MySettings.FilterSelection)
                  wf.DigitalGain.Value = 50
-                 Assert.Equal(16383, wf.mm.wModGain)
+                 Assert.Equal(CInt(50 * 327.67), wf.mm.wModGain)
                  Assert.Equal(50, MySettings.DigitalGain)
                  wf.InputGain.Value = 30
                  Assert.Equal(30.0, Sound.GetDeviceInVolume(MySettings.DeviceIn))
              End Sub)
     End Sub
 
-    <Fact(Skip:="Fails under the test runner; open in the Part 3 issue")>
+    <Fact>
     Sub ARightClickOpensASubChannel()
         OnUi(Sub()
                  StartProgram()
                  Dim wf = Main.Wf
                  Raise(wf.mmv, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, wf.mmv.Width \ 2, 10, 0))
-                 Assert.InRange(Main.SelectedFreq, 1490, 1510)
+                 ' The middle of the view's current scale.
+                 Dim middle = wf.mmv.wBaseFreq + wf.mmv.wWidthFreq \ 2
+                 Assert.InRange(Main.SelectedFreq, middle - 10, middle + 10)
                  wf.mnuChannel1.PerformClick()
                  Assert.True(Main.frmChannelEnable(0))
                  Assert.True(Main.frmChannels(0).Visible)

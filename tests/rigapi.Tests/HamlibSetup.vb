@@ -63,7 +63,10 @@ Public Module HamlibSetup
                                    If Not f.Modal OrElse answered.Contains(f) Then Continue For
                                    If answer IsNot Nothing AndAlso Not f.GetType.FullName.Contains("MessageBox") Then
                                        answered.Add(f)
-                                       answer(f)
+                                       ' Answered from the message loop, not inside this tick: Mono
+                                       ' skips a timer's ticks while its handler runs, so a message
+                                       ' box the answer opens would never be closed.
+                                       f.BeginInvoke(answer, f)
                                    Else
                                        seen.Add(MessageText(f))
                                        f.Close()
