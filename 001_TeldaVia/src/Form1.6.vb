@@ -17,11 +17,12 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Once, 1.5 s after the window shows: the radio is opened when it was on at the last exit.
+    ''' Once, 1.5 s after the window shows: the radio is opened when it was on at the last exit
+    ''' and the user has not opened it since.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
-        If MySettings.RadioEnable Then RadioEnable = True
+        If MySettings.RadioEnable AndAlso Not Rig.Connected Then RadioEnable = True
     End Sub
 
     Private Sub Form1_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd

@@ -67,7 +67,8 @@ Public Module ProgramSetup
         End If
         WithModals(Sub()
                        Main.Show()
-                       WaitFor(Function() Main.appenabled, 3000)
+                       ' Started: enabled, and Timer1's once-only start work done.
+                       WaitFor(Function() Main.appenabled AndAlso Not Main.Timer1.Enabled, 4000)
                    End Sub, If(answer, AddressOf EnterCallsign))
     End Sub
 

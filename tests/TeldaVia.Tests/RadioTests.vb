@@ -11,6 +11,40 @@ Public Class RadioTests
     End Sub
 
     <Fact>
+    Sub EnablingOpensTheRigAndTheBarFollowsIt()
+        Dim listener = StartListener()
+        OnUi(Sub()
+                 StartProgram()
+                 UseDummyRig(listener)
+                 Main.Wf.cboMode.SelectedIndex = 0
+                 Main.EnableToolStripMenuItem.PerformClick()
+                 Assert.True(Main.RadioEnable, "radio off: " & Main.lblRig.Text)
+                 Assert.True(WaitFor(Function() Main.lblRig.Text = "Hamlib Dummy" AndAlso Main.lblFreq.Text = "145.000000"), Main.lblRig.Text & " " & Main.lblFreq.Text)
+
+                 Raise(Main.btn20M, "OnClick")
+                 Assert.True(WaitFor(Function() Main.lblFreq.Text = "14.070000"), Main.lblFreq.Text)
+                 Raise(Main.btnSplit, "OnClick")
+                 Assert.True(WaitFor(Function() Main.btnSplit.ForeColor = System.Drawing.Color.Red))
+                 Raise(Main.btnBEQA, "OnClick")
+                 Raise(Main.btn40M, "OnClick")
+                 Assert.True(WaitFor(Function() Main.lblFreq.Text = "7.070000"), Main.lblFreq.Text)
+                 Raise(Main.btnAEQB, "OnClick")
+                 Assert.True(WaitFor(Function() Main.lblFreq.Text = "14.070000"), Main.lblFreq.Text)
+
+                 MySettings.SoftwarePTT = True
+                 Main.TXToolStripMenuItem.PerformClick()
+                 Assert.True(WaitFor(Function() Main.Rig.Rig_TX = 1))
+                 Main.RXToolStripMenuItem.PerformClick()
+                 Assert.True(WaitFor(Function() Main.Rig.Rig_TX = 0))
+
+                 Main.EnableToolStripMenuItem.PerformClick()
+                 Assert.False(Main.Rig.Connected)
+                 Assert.Equal(14070000.0, MySettings.RigFrequency)
+             End Sub)
+        listener.Stop()
+    End Sub
+
+    <Fact>
     Sub ARigThatCannotBeOpenedShowsTheErrorAndStaysOff()
         OnUi(Sub()
                  StartProgram()
