@@ -222,7 +222,7 @@ Partial Public Class Form1
 
         If TenxLoggerActive = True Then
             ' The count is 4 of the five bytes, so the text covered is "LOG:".
-            LoggerClient.Send(System.Text.Encoding.ASCII.GetBytes("LOG:@"), 4, "localhost", 8888)
+            LoggerClient.Send(System.Text.Encoding.ASCII.GetBytes("LOG:@"), 4, MySettings.TenxHost, MySettings.TenxPort)
         End If
 
         If N3FJPLog.Enabled = True Then
@@ -346,7 +346,7 @@ Partial Public Class Form1
 
             If TenxLoggerActive = True Then
                 ' The count is 6 of the seven bytes, so the text covered is "CLEAR:".
-                LoggerClient.Send(System.Text.Encoding.ASCII.GetBytes("CLEAR:@"), 6, "localhost", 8888)
+                LoggerClient.Send(System.Text.Encoding.ASCII.GetBytes("CLEAR:@"), 6, MySettings.TenxHost, MySettings.TenxPort)
             End If
         End If
     End Sub

@@ -58,4 +58,13 @@ Partial Public Class Form1
         frm.ShowDialog(Me)
     End Sub
 
+    ''' <summary>
+    ''' Logger Selection > Tenx logger: contacts and fields go over UDP to the host and port that
+    ''' frmTenxConfig stores.
+    ''' </summary>
+    Private Sub TenxLoggerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TenxLoggerToolStripMenuItem.Click
+        If LoggerClient Is Nothing Then LoggerClient = New Net.Sockets.UdpClient
+        TenxLoggerActive = Not TenxLoggerActive
+    End Sub
+
 End Class

@@ -42,18 +42,30 @@ Public Class MacroTests
     End Sub
 
     <Fact>
-    Sub LogClearEmptiesFieldsAndBuffersWhenTheTransmissionEnds()
-        OnUi(Sub()
-                 StartProgram()
-                 Main.Callsign = "K1ABC"
-                 Main.RXbuffer.Text = "old text"
-                 MySettings.MacroDef(1, 1) = "<TX>TU<LOGCLEAR><RX>"
-                 MySettings.MacroSelectedBank = 0
-                 Click(MacroButton(1))
-                 Assert.True(WaitFor(Function() Main.Wf.lblTXRXStatus.Text = "RX" AndAlso Main.Callsign = "", 8000))
-                 Assert.Equal("", Main.txtBuffer.Text)
-                 Assert.DoesNotContain("old text", Main.RXbuffer.Text)
-             End Sub)
+    Sub LogClearLogsToTheTenxLoggerAndEmptiesFieldsAndBuffersOnce()
+        Using tenx As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Loopback, 0))
+            OnUi(Sub()
+                     StartProgram()
+                     MySettings.TenxHost = "127.0.0.1"
+                     MySettings.TenxPort = CType(tenx.Client.LocalEndPoint, Net.IPEndPoint).Port
+                     If Not Main.TenxLoggerActive Then Main.TenxLoggerToolStripMenuItem.PerformClick()
+                     Main.Callsign = "K1ABC"
+                     Main.RXbuffer.Text = "old text"
+                     MySettings.MacroDef(1, 1) = "<TX>TU<LOGCLEAR><RX>"
+                     MySettings.MacroSelectedBank = 0
+                     Click(MacroButton(1))
+                     Assert.True(WaitFor(Function() Main.Wf.lblTXRXStatus.Text = "RX" AndAlso Main.Callsign = "", 8000))
+                     Assert.Equal("", Main.txtBuffer.Text)
+                     Assert.DoesNotContain("old text", Main.RXbuffer.Text)
+                     Main.TenxLoggerToolStripMenuItem.PerformClick()
+                 End Sub)
+            Dim got As New List(Of String)
+            Dim from As Net.IPEndPoint = Nothing
+            While tenx.Available > 0
+                got.Add(Text.Encoding.ASCII.GetString(tenx.Receive(from)))
+            End While
+            Assert.Equal({"LOG:", "CLEAR:"}, got)
+        End Using
     End Sub
 
     <Fact>

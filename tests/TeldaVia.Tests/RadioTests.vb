@@ -31,6 +31,18 @@ Public Class RadioTests
                  Raise(Main.btnAEQB, "OnClick")
                  Assert.True(WaitFor(Function() Main.lblFreq.Text = "14.070000"), Main.lblFreq.Text)
 
+                 ' The centre click moves the rig by the offset of the clicked signal from the
+                 ' centre (USB: 1800 Hz clicked, 1500 Hz centre, 300 Hz up); RA shows it on the scale.
+                 MySettings.FreqCenter = True
+                 MySettings.CenterFreq = 1500
+                 Main.Wf.GetType.GetMethod("MMV_OnLMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                     Invoke(Main.Wf, {Main.Wf.mmv, New AxMMVARILib._DXMMVViewEvents_OnLMouseUpEvent(1800)})
+                 Assert.True(WaitFor(Function() Main.lblFreq.Text = "14.070300"), Main.lblFreq.Text)
+                 Assert.Equal(1500, Main.Wf.mm.wRxCarrier(0))
+                 If MySettings.WaterFallRadioFreq Then Main.Wf.tsRA.PerformClick()
+                 Main.Wf.tsRA.PerformClick()
+                 Assert.Equal(14070300, Main.Wf.mmv.dwFreqHz)
+
                  MySettings.SoftwarePTT = True
                  Main.TXToolStripMenuItem.PerformClick()
                  Assert.True(WaitFor(Function() Main.Rig.Rig_TX = 1))
@@ -39,7 +51,7 @@ Public Class RadioTests
 
                  Main.EnableToolStripMenuItem.PerformClick()
                  Assert.False(Main.Rig.Connected)
-                 Assert.Equal(14070000.0, MySettings.RigFrequency)
+                 Assert.Equal(14070300.0, MySettings.RigFrequency)
              End Sub)
         listener.Stop()
     End Sub

@@ -60,6 +60,11 @@ Public Class WaterfallTests
                  Assert.True(Main.frmChannelEnable(0))
                  Assert.True(Main.frmChannels(0).Visible)
                  Assert.Equal(Main.SelectedFreq, wf.mm.wRxCarrier(1))
+                 ' A character the engine decodes on channel 2 goes to that window.
+                 wf.GetType.GetMethod("MM_OnRxChar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                     Invoke(wf, {wf.mm, New AxMMVARILib._DMMVARIEvents_OnRxCharEvent(AscW("K"), 1)})
+                 Assert.Equal("K", Main.frmChannels(0).RXbuffer.Text)
+                 Assert.DoesNotContain("K", Main.RXbuffer.Text)
                  Main.frmChannels(0).Close()
                  Assert.False(Main.frmChannelEnable(0))
              End Sub)
