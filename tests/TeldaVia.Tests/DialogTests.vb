@@ -29,6 +29,8 @@ Public Class DialogTests
     Sub TenxDialogRefusesANonNumericPortAndStoresAGoodOne()
         OnUi(Sub()
                  StartProgram()
+                 MySettings.TenxHost = "localhost"
+                 MySettings.TenxPort = 8888
                  Dim shownHost As String = ""
                  Dim portAfterRefusal As Integer
                  Dim msgs = WithModals(Sub() Main.TenxLoggerClientToolStripMenuItem.PerformClick(),
