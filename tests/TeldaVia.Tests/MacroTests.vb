@@ -81,6 +81,27 @@ Public Class MacroTests
     End Sub
 
     <Fact>
+    Sub TheEditorStoresAMacroAndItsBankNameAcrossARestart()
+        OnUi(Sub()
+                 StartProgram()
+                 Main.cboBankNames.SelectedIndex = 3
+                 WithModals(Sub() Raise(MacroButton(4), "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0)),
+                            Sub(f)
+                                Find(Of TextBox)(f, "txtButton").Text = "73"
+                                Find(Of TextBox)(f, "txtMacro").Text = "<TX>73 <CALL><RX>"
+                                Find(Of TextBox)(f, "txtBank").Text = "Contest"
+                                Find(Of Button)(f, "btnOK").PerformClick()
+                            End Sub)
+                 Assert.Equal("73", MacroButton(4).Text)
+                 Assert.Equal("Contest", Main.cboBankNames.Items(3))
+                 StartProgram()
+                 Assert.Equal("<TX>73 <CALL><RX>", MySettings.MacroDef(1, 34))
+                 Assert.Equal("Contest", MySettings.MacroBankNames(3))
+                 Assert.Equal("73", MacroButton(4).Text)
+             End Sub)
+    End Sub
+
+    <Fact>
     Sub BanksRenameTheButtonsAndExportImportBringsTheMacrosBack()
         OnUi(Sub()
                  StartProgram()
