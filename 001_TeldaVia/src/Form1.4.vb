@@ -547,6 +547,11 @@ Partial Public Class Form1
                 N3FJPLog.SearchLog("CALL", Callsign)
             End If
 
+            ' On any band, in the mode the logger logs in.
+            If AutomaticDupeCheckToolStripMenuItem.Checked Then
+                N3FJPLog.DupeCheck(Callsign, "", N3FJPLog.GetMode())
+            End If
+
         Else
             UpdateTenxLogger()
         End If

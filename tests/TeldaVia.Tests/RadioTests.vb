@@ -17,6 +17,8 @@ Public Class RadioTests
                  StartProgram()
                  UseDummyRig(listener)
                  Main.Wf.cboMode.SelectedIndex = 0
+                 MySettings.AnchorFreqPSK(3) = 7.07
+                 MySettings.AnchorFreqPSK(5) = 14.07
                  Main.EnableToolStripMenuItem.PerformClick()
                  Assert.True(Main.RadioEnable, "radio off: " & Main.lblRig.Text)
                  Assert.True(WaitFor(Function() Main.lblRig.Text = "Hamlib Dummy" AndAlso Main.lblFreq.Text = "145.000000"), Main.lblRig.Text & " " & Main.lblFreq.Text)
