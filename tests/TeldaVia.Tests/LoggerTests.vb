@@ -58,8 +58,11 @@ Public Class LoggerTests
                  Assert.True(WaitFor(Function() Main.btnLog.Visible AndAlso Main.lblSerialNumber.Text = "001"), "serial " & Main.lblSerialNumber.Text)
                  Assert.True(WaitFor(Function() Main.N3FJPVisibleFields.Contains("TXTENTRYCALL")))
 
+                 Main.N3FJPLog.ShowPreviouslyWorked = True
                  SendField("K1ABC", "TXTENTRYCALL")
                  AssertLoggerGot("<CONTROL>TXTENTRYCALL</CONTROL><VALUE>K1ABC</VALUE>")
+                 AssertLoggerGot("<SEARCHLOG><FIELD>CALL</FIELD><VALUE>K1ABC</VALUE>")
+                 Main.N3FJPLog.ShowPreviouslyWorked = False
                  AssertLoggerGot("<CONTROL>TXTENTRYRSTS</CONTROL><VALUE>599</VALUE>")
                  SendField("Bob", "TXTENTRYNAMER")
                  AssertLoggerGot("<CONTROL>TXTENTRYNAMER</CONTROL><VALUE>Bob</VALUE>")
@@ -85,6 +88,12 @@ Public Class LoggerTests
                  AssertLoggerGot("<QTCHEADER><VALUE>1234 DL1ABC 599</VALUE>")
                  Main.LogQTC3ToolStripMenuItem.PerformClick()
                  AssertLoggerGot("<LOGQTC><INDEX>3</INDEX><RESENT>TRUE</RESENT><VALUE>1234 DL1ABC 599</VALUE>")
+
+                 ' The waterfall's mode and speed go to the logger when it is to be told.
+                 Main.N3FJPLog.SendMode = True
+                 Main.Wf.cboMode.SelectedIndex = 3
+                 AssertLoggerGot("<CHANGEMODE><VALUE>MFSK")
+                 Main.N3FJPLog.SendMode = False
 
                  Main.N3FJPToolStripMenuItem.PerformClick()
                  Assert.False(Main.N3FJPLog.Enabled)

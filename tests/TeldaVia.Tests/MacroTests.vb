@@ -49,7 +49,12 @@ Public Class MacroTests
                      MySettings.TenxHost = "127.0.0.1"
                      MySettings.TenxPort = CType(tenx.Client.LocalEndPoint, Net.IPEndPoint).Port
                      If Not Main.TenxLoggerActive Then Main.TenxLoggerToolStripMenuItem.PerformClick()
-                     Main.Callsign = "K1ABC"
+                     ' A callsign clicked in the RX text goes to the Tenx logger with the other fields.
+                     Main.mnuSelectedText.Text = "K1ABC"
+                     Main.mnuCTXPopupText.Show(Main.RXbuffer, 1, 1)
+                     CType(Main.mnuCTXPopupText.Items("mnuFieldTXTENTRYCALL"), ToolStripMenuItem).PerformClick()
+                     Main.mnuCTXPopupText.Close()
+                     Assert.Equal("K1ABC", Main.Callsign)
                      Main.RXbuffer.Text = "old text"
                      MySettings.MacroDef(1, 1) = "<TX>TU<LOGCLEAR><RX>"
                      MySettings.MacroSelectedBank = 0
@@ -64,7 +69,9 @@ Public Class MacroTests
             While tenx.Available > 0
                 got.Add(Text.Encoding.ASCII.GetString(tenx.Receive(from)))
             End While
-            Assert.Equal({"LOG:", "CLEAR:"}, got)
+            Assert.Equal(3, got.Count)
+            Assert.StartsWith("CALL:K1ABC@NAME:@", got(0))
+            Assert.Equal({"LOG:", "CLEAR:"}, got.Skip(1))
         End Using
     End Sub
 
