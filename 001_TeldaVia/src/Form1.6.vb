@@ -67,4 +67,9 @@ Partial Public Class Form1
         TenxLoggerActive = Not TenxLoggerActive
     End Sub
 
+    Private Sub EditShowConfigurationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditShowConfigurationToolStripMenuItem.Click
+        Dim frm As New TextEditor
+        frm.ShowDialog(Me)
+    End Sub
+
 End Class

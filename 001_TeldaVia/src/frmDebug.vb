@@ -71,9 +71,11 @@ Public Class FrmDebug
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
         'COPY BUTTON ***********
-        My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(rtfError.Text, TextDataFormat.Text)
-        My.Computer.Clipboard.SetText(rtfError.Rtf, TextDataFormat.Rtf)
+        ' Both formats in one data object: a second SetText would replace the first.
+        Dim report As New DataObject
+        report.SetText(rtfError.Text, TextDataFormat.Text)
+        report.SetText(rtfError.Rtf, TextDataFormat.Rtf)
+        My.Computer.Clipboard.SetDataObject(report)
     End Sub
 
     ''' <summary>
