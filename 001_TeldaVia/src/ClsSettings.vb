@@ -162,6 +162,11 @@ Public Class ClsSettings
     Public AutoCQInterval As Integer = 60
     Public AutoCQMacro As Integer = 0
 
+    ''' <summary>
+    ''' The FTP folder that holds version.txt (the newest version, e.g. 1.2.0.0) and TeldaVia.zip.
+    ''' </summary>
+    Public UpdateServer As String = "ftp://localhost/"
+
     Public TenxHost As String = "localhost"
     Public TenxPort As Integer = 8888
 

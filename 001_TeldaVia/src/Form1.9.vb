@@ -28,4 +28,30 @@ Partial Public Class Form1
         PSKReproter.ReportStation(mnuSelectedText.Text, CLng(dial) + Wf.mm.wRxCarrier(0), mode)
     End Sub
 
+    ''' <summary>
+    ''' Reads the newest version from the update server and shows mnuUpdate when it is newer than
+    ''' this one.
+    ''' </summary>
+    Private Sub CheckForUpdateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckForUpdateToolStripMenuItem.Click
+        Try
+            NewVersion = ftp.ReadText(MySettings.UpdateServer & "version.txt").Trim.Split("."c)
+        Catch ex As Exception
+            MessageBox.Show(Me, "The update server cannot be reached: " & ex.Message)
+            Return
+        End Try
+        CurrentVersion = My.Application.Info.Version.ToString.Split("."c)
+        mnuUpdate.Visible = CheckVersion(NewVersion, CurrentVersion)
+        If Not mnuUpdate.Visible Then MessageBox.Show(Me, "This is the newest version.")
+    End Sub
+
+    Private Sub MnuUpdate_Click(sender As Object, e As EventArgs) Handles mnuUpdate.Click
+        Dim target As String = IO.Path.Combine(DataFolder, "TeldaVia-" & String.Join(".", NewVersion) & ".zip")
+        Try
+            ftp.Download(MySettings.UpdateServer & "TeldaVia.zip", target)
+            MessageBox.Show(Me, "The update is saved as " & target)
+        Catch ex As Exception
+            MessageBox.Show(Me, "The update could not be fetched: " & ex.Message)
+        End Try
+    End Sub
+
 End Class
