@@ -54,4 +54,12 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Disabled while the keyer is open (IsWinKey), so its port cannot change in use.
+    ''' </summary>
+    Private Sub WinKeyerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WinKeyerToolStripMenuItem.Click
+        Dim frm As New WinKeyerConfig
+        frm.ShowDialog(Me)
+    End Sub
+
 End Class
