@@ -18,9 +18,9 @@ Public Module HamlibSetup
     ''' A rigAPI on Hamlib's Dummy rig (model 1) behind a "Network" port: Hamlib opens a TCP
     ''' connection to the port's address, so a listener on this machine stands there.
     ''' </summary>
-    Public Function DummyRig(listener As Net.Sockets.TcpListener) As rigapi.rigAPI
+    Public Function DummyRig(listener As Net.Sockets.TcpListener, appName As String) As rigapi.rigAPI
         LayHamlib()
-        Dim r As New rigapi.rigAPI("RigTest" & Guid.NewGuid.ToString("N"))
+        Dim r As New rigapi.rigAPI(appName)
         r.Rig_Model = 1
         r.Rig_Port = "Network"
         r.Rig_NetAddress = "127.0.0.1"

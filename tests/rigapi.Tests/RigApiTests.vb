@@ -6,7 +6,11 @@ Public Class RigApiTests
     Implements IDisposable
 
     Private ReadOnly listener As Net.Sockets.TcpListener = StartListener()
-    Private ReadOnly rig As Api = DummyRig(listener)
+    ''' <summary>
+    ''' Each test keeps its rig settings under a name of its own and deletes them at the end.
+    ''' </summary>
+    Private ReadOnly appName As String = "RigTest" & Guid.NewGuid.ToString("N")
+    Private ReadOnly rig As Api = DummyRig(listener, appName)
     Private ReadOnly updates As New Concurrent.ConcurrentQueue(Of Api.struRadioResults)
     Private ReadOnly connected As New Concurrent.ConcurrentQueue(Of Boolean)
 
@@ -18,6 +22,7 @@ Public Class RigApiTests
     Public Sub Dispose() Implements IDisposable.Dispose
         If rig.Connected Then rig.close()
         listener.Stop()
+        DeleteSetting("HamLib_" & appName)
     End Sub
 
     ''' <summary>
