@@ -33,6 +33,26 @@ Public Class RadioTests
                  Raise(Main.btnAEQB, "OnClick")
                  Assert.True(WaitFor(Function() Main.lblFreq.Text = "14.070000"), Main.lblFreq.Text)
 
+                 ' An anchor changed and a band switched off in Radio Control > Configure.
+                 WithModals(Sub() Main.ConfigureToolStripMenuItem.PerformClick(),
+                            Sub(f)
+                                If f.Name = "FrmRigSetup" Then
+                                    Find(Of TextBox)(f, "PSK40").Text = "7.074"
+                                    Find(Of Button)(f, "btnBandButtons").PerformClick()
+                                    Find(Of Button)(f, "Button1").PerformClick()
+                                Else
+                                    Find(Of CheckBox)(f, "cb60M").Checked = False
+                                    Find(Of CheckBox)(f, "cb40M").Checked = True
+                                    Find(Of Button)(f, "btnOK").PerformClick()
+                                End If
+                            End Sub)
+                 Assert.False(Main.btn60M.Visible)
+                 Raise(Main.btn40M, "OnClick")
+                 Assert.True(WaitFor(Function() Main.lblFreq.Text = "7.074000"), Main.lblFreq.Text)
+                 ' B still holds 14.070 from A>>B, so Swap brings it to A.
+                 Raise(Main.btnSwap, "OnClick")
+                 Assert.True(WaitFor(Function() Main.lblFreq.Text = "14.070000"), Main.lblFreq.Text)
+
                  ' The centre click moves the rig by the offset of the clicked signal from the
                  ' centre (USB: 1800 Hz clicked, 1500 Hz centre, 300 Hz up); RA shows it on the scale.
                  MySettings.FreqCenter = True
