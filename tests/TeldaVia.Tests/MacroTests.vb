@@ -160,10 +160,29 @@ Public Class MacroTests
                  Assert.Equal(hidden, Main.Wf.TableLayoutGain.Visible)
                  Main.HideUpperMacroBarToolStripMenuItem.PerformClick()
                  Assert.False(MacroButton(0).Visible)
+                 Dim color = If(Main.txtBuffer.ForeColor.ToArgb = Drawing.Color.Maroon.ToArgb, Drawing.Color.Navy, Drawing.Color.Maroon)
+                 ' The right-click (WM_CONTEXTMENU) that opens the buffer menu on txtBuffer.
+                 Dim at = Main.txtBuffer.PointToScreen(New Drawing.Point(5, 5))
+                 Dim m = Message.Create(Main.txtBuffer.Handle, &H7B, Main.txtBuffer.Handle, New IntPtr(at.Y << 16 Or at.X))
+                 Raise(Main.txtBuffer, "WndProc", m)
+                 WithModals(Sub() Main.ForegroundCOlorToolStripMenuItem1.PerformClick(), Sub(f) AnswerCommonDialog(f, Sub(d) CType(d, ColorDialog).Color = color))
+                 Main.ContextMenuStrip1.Close()
+                 Assert.Equal(color.ToArgb, Main.txtBuffer.ForeColor.ToArgb)
                  StartProgram()
                  Assert.Equal(Not shown, MySettings.ShowMacroMenu)
                  Assert.Equal(Not hidden, MySettings.HideGainPanel)
+                 Assert.Equal(color.ToArgb, Main.txtBuffer.ForeColor.ToArgb)
              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's colour and font dialogs run in a form that holds the dialog; set it and press OK.
+    ''' </summary>
+    Private Shared Sub AnswerCommonDialog(f As Form, setIt As Action(Of CommonDialog))
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim dlg = CType(f.GetType.GetField("owner", flags).GetValue(f), CommonDialog)
+        setIt(dlg)
+        Raise(dlg.GetType.GetField("okButton", flags).GetValue(dlg), "OnClick")
     End Sub
 
 End Class
