@@ -322,11 +322,7 @@ Partial Public Class Form1
         StartMacros()
     End Sub
 
-    Private Sub ActivateAutoCQToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ActivateAutoCQToolStripMenuItem.Click
-        AutoCQEnable = Not AutoCQEnable
-    End Sub
-
-    Private Sub LblAutoCqTime_Click(sender As Object, e As EventArgs) Handles lblAutoCqTime.Click
+    Private Sub ActivateAutoCQToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ActivateAutoCQToolStripMenuItem.Click, lblAutoCqTime.Click
         AutoCQEnable = Not AutoCQEnable
     End Sub
 

@@ -25,10 +25,6 @@ Partial Public Class Form1
         If MySettings.RadioEnable AndAlso Not Rig.Connected Then RadioEnable = True
     End Sub
 
-    Private Sub Form1_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
-        MySettings.MainFormProps = New ClsSettings.FormProps With {.top = Top, .left = Left, .width = Width, .height = Height}
-    End Sub
-
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MySettings.MainFormProps = New ClsSettings.FormProps With {.top = Top, .left = Left, .width = Width, .height = Height}
         MySettings.WaterfallProps = New ClsSettings.FormProps With {.top = Wf.Top, .left = Wf.Left, .width = Wf.Width, .height = Wf.Height}
