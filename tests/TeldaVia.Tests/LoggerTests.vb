@@ -12,8 +12,7 @@ Public Class LoggerTests
     Private ReadOnly port As Integer
 
     Public Sub New()
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
+        Dim l = StartListener()
         port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
         l.Stop()
         Dim exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/N3FJPLogger/bin/Debug/net48/N3FJPLogger.exe"))

@@ -10,8 +10,7 @@ Public Class UpdateTests
     Sub OnlyANewerVersionOffersTheUpdateAndItIsFetched()
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "updates" & Guid.NewGuid.ToString("N"))).FullName
         File.WriteAllText(Path.Combine(folder, "TeldaVia.zip"), "package")
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
+        Dim l = StartListener()
         Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
         l.Stop()
         Dim server = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & port & " -d """ & folder & """") With {.UseShellExecute = False, .RedirectStandardError = True})
