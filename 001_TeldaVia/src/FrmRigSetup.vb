@@ -146,6 +146,9 @@ Public Class FrmRigSetup
               PSK6.Leave,
               PSK2.Leave,
               PSK125.Leave,
+              PSK70.Leave,
+              PSK23.Leave,
+              PSK30.Leave,
               RTTY160.Leave,
               RTTY80.Leave,
               RTTY40.Leave,
@@ -158,6 +161,9 @@ Public Class FrmRigSetup
               RTTY2.Leave,
               RTTY125.Leave,
               RTTY70.Leave,
+              RTTY60.Leave,
+              RTTY10.Leave,
+              RTTY23.Leave,
               MFSK160.Leave,
               MFSK80.Leave,
               MFSK60.Leave,
@@ -169,7 +175,10 @@ Public Class FrmRigSetup
               MFSK6.Leave,
               MFSK2.Leave,
               MFSK125.Leave,
-              MFSK70.Leave
+              MFSK70.Leave,
+              MFSK30.Leave,
+              MFSK10.Leave,
+              MFSK23.Leave
 
         Dim t As TextBox = DirectCast(sender, TextBox)
 

@@ -482,9 +482,9 @@ Partial Class FrmSound
         Me.TableLayoutPanel2.Controls.Add(Me.txtWFStart, 1, 7)
         Me.TableLayoutPanel2.Controls.Add(Me.btnCancel, 2, 8)
         Me.TableLayoutPanel2.Controls.Add(Me.btnAccept, 1, 8)
-        Me.TableLayoutPanel2.Controls.Add(Me.AFCWidth, 0, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.AFCLevel, 0, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.Label6, 0, 2)
-        Me.TableLayoutPanel2.Controls.Add(Me.AFCLevel, 0, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.AFCWidth, 0, 3)
         Me.TableLayoutPanel2.Controls.Add(Me.Label8, 0, 4)
         Me.TableLayoutPanel2.Controls.Add(Me.PowerOutput, 0, 5)
         Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill

@@ -15,6 +15,9 @@ Public Class DialogTests
                                 Find(Of ComboBox)(f, "cboDeviceOut").SelectedIndex = 0
                                 Find(Of ComboBox)(f, "cboComport").SelectedItem = "NONE"
                                 Find(Of CheckBox)(f, "cbDTR").Checked = True
+                                Dim table = Find(Of TableLayoutPanel)(f, "TableLayoutPanel2")
+                                Dim caption = table.Controls.OfType(Of Label).First(Function(l) l.Text = "AFC Level")
+                                CObj(table.GetControlFromPosition(0, table.GetRow(caption) + 1)).Value = 30
                                 Find(Of Button)(f, "btnAccept").PerformClick()
                             End Sub)
                  Assert.Equal("Stand-in Capture", listed)
@@ -22,6 +25,8 @@ Public Class DialogTests
                  Assert.True(MySettings.ComPortDTR)
                  Assert.Equal("0,0", Main.Wf.mm.strSoundID)
                  Assert.Equal(1, Main.Wf.mm.bPTTLines(1))
+                 Assert.Equal(30, MySettings.AFCLevel)
+                 Assert.Equal(30, Main.Wf.mm.wAFCLevel)
              End Sub)
     End Sub
 
@@ -58,12 +63,14 @@ Public Class DialogTests
                  Dim msgs = WithModals(Sub() Main.ConfigureToolStripMenuItem.PerformClick(),
                                        Sub(f)
                                            If f.Name = "FrmRigSetup" Then
-                                               Dim psk20 = Find(Of TextBox)(f, "PSK20")
-                                               shown = psk20.Text
-                                               psk20.Text = "500"
-                                               Raise(psk20, "OnLeave")
-                                               afterRefusal = psk20.Text
-                                               psk20.Text = "14.071"
+                                               Dim psk30 = Find(Of TextBox)(f, "PSK30")
+                                               shown = psk30.Text
+                                               psk30.Text = "abc"
+                                               Raise(psk30, "OnLeave")
+                                               psk30.Text = "500"
+                                               Raise(psk30, "OnLeave")
+                                               afterRefusal = psk30.Text
+                                               psk30.Text = "10.141"
                                                Find(Of Button)(f, "btnBandButtons").PerformClick()
                                                Find(Of Button)(f, "Button1").PerformClick()
                                            Else
@@ -71,10 +78,10 @@ Public Class DialogTests
                                                Find(Of Button)(f, "btnOK").PerformClick()
                                            End If
                                        End Sub)
-                 Assert.Equal("14.07", shown)
+                 Assert.Equal("10.142", shown)
                  Assert.Equal("", afterRefusal)
-                 Assert.Equal({"Frequency value must be a decimal number < 450 Mhz"}, msgs)
-                 Assert.Equal(14.071, MySettings.AnchorFreqPSK(5))
+                 Assert.Equal({"Frequency value must be a decimal number < 450 Mhz", "Frequency value must be a decimal number < 450 Mhz"}, msgs)
+                 Assert.Equal(10.141, MySettings.AnchorFreqPSK(4))
                  Assert.False(MySettings.BandbuttonsEnable(2))
                  Assert.True(MySettings.BandbuttonsEnable(3))
              End Sub)
