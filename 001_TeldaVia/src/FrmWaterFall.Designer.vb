@@ -275,7 +275,6 @@ Partial Class FrmWaterFall
         '
         'cboFilter
         '
-        Me.cboFilter.DropDownWidth = 10
         Me.cboFilter.IntegralHeight = False
         Me.cboFilter.Items.AddRange(New Object() {"None", "Wide", "Medium", "Narrow", "Thin"})
         Me.cboFilter.Name = "cboFilter"
@@ -290,7 +289,7 @@ Partial Class FrmWaterFall
         'cboMode
         '
         Me.cboMode.AutoSize = False
-        Me.cboMode.DropDownWidth = 10
+        Me.cboMode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboMode.IntegralHeight = False
         Me.cboMode.Items.AddRange(New Object() {"bpsk", "rtty-L", "rtty-U", "mfsk-L", "mfsk-U", "qpsk-L", "qpsk-U", "FSK", "TINYFSK", "WinKey"})
         Me.cboMode.Name = "cboMode"
@@ -300,7 +299,7 @@ Partial Class FrmWaterFall
         'cboSpeed
         '
         Me.cboSpeed.AutoSize = False
-        Me.cboSpeed.DropDownWidth = 10
+        Me.cboSpeed.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboSpeed.IntegralHeight = False
         Me.cboSpeed.Name = "cboSpeed"
         Me.cboSpeed.Size = New System.Drawing.Size(46, 23)

@@ -100,6 +100,20 @@ Public Module ProgramSetup
         m.Invoke(c, If(args.Length = 0, {EventArgs.Empty}, args))
     End Sub
 
+    ''' <summary>
+    ''' Presses a key as the keyboard does: WM_KEYDOWN and WM_KEYUP are posted to the focused window
+    ''' through Mono's XplatUI and go through the message loop.
+    ''' </summary>
+    Public Sub PressKey(k As Keys)
+        Dim xplat = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim focused = xplat.GetMethod("GetFocus", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+        Dim post = xplat.GetMethods(BindingFlags.NonPublic Or BindingFlags.Static).First(Function(m) m.Name = "PostMessage" AndAlso m.GetParameters.Length = 4)
+        For Each msg In {&H100, &H101}
+            post.Invoke(Nothing, {focused, [Enum].ToObject(post.GetParameters()(1).ParameterType, msg), New IntPtr(k), IntPtr.Zero})
+        Next
+        Application.DoEvents()
+    End Sub
+
     Public Function Find(Of T As Control)(f As Control, name As String) As T
         Return CType(f.Controls.Find(name, True)(0), T)
     End Function

@@ -7,7 +7,11 @@ Public Class WaterfallTests
         OnUi(Sub()
                  StartProgram()
                  Dim wf = Main.Wf
-                 wf.cboMode.SelectedIndex = 1
+                 ' The mode is picked with the keyboard and the box left with Return.
+                 wf.cboMode.SelectedIndex = 0
+                 wf.cboMode.Focus()
+                 PressKey(Keys.Down)
+                 PressKey(Keys.Return)
                  Assert.Equal("rtty-L", wf.mm.strMode(0))
                  Assert.Equal(1, MySettings.DigitalMode)
                  wf.cboSpeed.SelectedIndex = 2
