@@ -201,12 +201,21 @@ Namespace AxMMVARILib
             End If
         End Sub
 
-        ''' <summary>Sends one queued character, which comes back through OnRxChar on channel 0.</summary>
+        ''' <summary>
+        ''' Sends one queued character, which comes back through OnRxChar on channel 0 and on each
+        ''' sub channel (1 to 8) whose receiver is on and whose carrier is within the signal's
+        ''' width (100 Hz) of the TX carrier.
+        ''' </summary>
         Private Sub TxTimer_Tick(sender As Object, e As EventArgs) Handles TxTimer.Tick
             If mTxQueue.Count > 0 Then
                 Dim c As Integer = mTxQueue(0)
                 mTxQueue.RemoveAt(0)
                 RaiseEvent OnRxChar(Me, New _DMMVARIEvents_OnRxCharEvent(c, 0))
+                For ch As Integer = 1 To 8
+                    If bRxEnabled(ch) AndAlso Math.Abs(wRxCarrier(ch) - mTxCarrier) <= 100 Then
+                        RaiseEvent OnRxChar(Me, New _DMMVARIEvents_OnRxCharEvent(c, ch))
+                    End If
+                Next
             ElseIf mStopAsked Then
                 StopTX()
             End If

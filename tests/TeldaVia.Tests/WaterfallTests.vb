@@ -52,24 +52,33 @@ Public Class WaterfallTests
     End Sub
 
     <Fact>
-    Sub ARightClickOpensASubChannel()
+    Sub ASubChannelOpenedAtTheTxCarrierShowsTheTextSent()
         OnUi(Sub()
                  StartProgram()
                  Dim wf = Main.Wf
-                 Raise(wf.mmv, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, wf.mmv.Width \ 2, 10, 0))
-                 ' The middle of the view's current scale.
-                 Dim middle = wf.mmv.wBaseFreq + wf.mmv.wWidthFreq \ 2
-                 Assert.InRange(Main.SelectedFreq, middle - 10, middle + 10)
-                 wf.mnuChannel1.PerformClick()
-                 Assert.True(Main.frmChannelEnable(0))
+                 wf.cboBandWidth.SelectedIndex = 0
+                 Dim tx = wf.mm.wTxCarrier
+                 ' A right click on the waterfall at a frequency, then a channel from its menu.
+                 Dim open = Sub(freq As Integer, item As ToolStripMenuItem)
+                                Raise(wf.mmv, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, CInt((freq - wf.mmv.wBaseFreq) * wf.mmv.Width / wf.mmv.wWidthFreq), 10, 0))
+                                item.PerformClick()
+                            End Sub
+                 open(tx, wf.mnuChannel1)
+                 Assert.InRange(Main.SelectedFreq, tx - 10, tx + 10)
                  Assert.True(Main.frmChannels(0).Visible)
                  Assert.Equal(Main.SelectedFreq, wf.mm.wRxCarrier(1))
-                 ' A character the engine decodes on channel 2 goes to that window.
-                 wf.GetType.GetMethod("MM_OnRxChar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                     Invoke(wf, {wf.mm, New AxMMVARILib._DMMVARIEvents_OnRxCharEvent(AscW("K"), 1)})
+                 open(tx + 500, wf.mnuChannel2)
+                 Main.RXbuffer.Clear()
+                 Raise(Main.txtBuffer, "OnKeyPress", New KeyPressEventArgs("K"c))
+                 Main.TXToolStripMenuItem.PerformClick()
+                 Assert.True(WaitFor(Function() wf.lblTXRXStatus.Text = "TX"))
+                 Main.RXToolStripMenuItem.PerformClick()
+                 Assert.True(WaitFor(Function() wf.lblTXRXStatus.Text = "RX"))
                  Assert.Equal("K", Main.frmChannels(0).RXbuffer.Text)
-                 Assert.DoesNotContain("K", Main.RXbuffer.Text)
+                 Assert.Equal("", Main.frmChannels(1).RXbuffer.Text)
+                 Assert.Equal("K", Main.RXbuffer.Text)
                  Main.frmChannels(0).Close()
+                 Main.frmChannels(1).Close()
                  Assert.False(Main.frmChannelEnable(0))
              End Sub)
     End Sub
