@@ -381,9 +381,11 @@ Partial Public Class Form1
             i = Rtf.GetCharIndexFromPosition(p)
             ' When the pointer is on the first character, i is 0 and the defaults are returned.
             If i > 0 Then
+                ' With no separator before it, the word starts at the first character.
+                Start = 1
                 For j = i To 1 Step -1
                     B = Mid(t, j, 1)
-                    If B = " " Or B = "." Or B = "-" Or B = "<" Or B = ">" Or B = "," Or B = "?" Or B = ";" Or B = ":" Or B = "~" Or B = "!" Or B = "@" Or B = vbLf Or j = 1 Then
+                    If B = " " Or B = "." Or B = "-" Or B = "<" Or B = ">" Or B = "," Or B = "?" Or B = ";" Or B = ":" Or B = "~" Or B = "!" Or B = "@" Or B = vbLf Then
                         Start = j + 1
                         Exit For
                     End If
@@ -399,7 +401,7 @@ Partial Public Class Form1
                     Dim sind As Integer = InStr(([End] + 1), t, " ")
                     wordtext(1) = Trim(Mid(t, [End], sind - [End] + 1)).Replace(vbCr, "").Replace(vbLf, "")
                     Dim sind1 As Integer = InStr(sind + 1, t, " ")
-                    wordtext(2) = Trim(Mid(t, sind + 2, sind1 - sind)).Replace(vbCr, "").Replace(vbLf, "")
+                    wordtext(2) = Trim(Mid(t, sind + 1, sind1 - sind)).Replace(vbCr, "").Replace(vbLf, "")
                 End If
             End If
 

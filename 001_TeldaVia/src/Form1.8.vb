@@ -68,12 +68,13 @@ Partial Public Class Form1
         {"TXTENTRYCLASS", "Class"}, {"TXTENTRYSERIALNOR", "Serial #"}, {"TXTENTRYCHECK", "Check"}, {"TXTENTRYCQZONE", "CQ Zone"}}
 
     ''' <summary>
-    ''' The field items are built anew from the fields the N3FJP logger shows; the Tenx logger
-    ''' takes them all.
+    ''' The field items and Send to County are built anew from the fields the N3FJP logger shows;
+    ''' the Tenx logger takes them all.
     ''' </summary>
     Private Sub MnuCTXPopupText_Opening(sender As Object, e As ComponentModel.CancelEventArgs) Handles mnuCTXPopupText.Opening
         ClearmnuCTX()
         Dim fields As IEnumerable(Of String) = If(N3FJPLog.Enabled, N3FJPVisibleFields, FieldItems.Keys)
+        SendToCounty.Visible = Not N3FJPLog.Enabled OrElse N3FJPVisibleFields.Contains("TXTENTRYCOUNTYR")
         Dim pos As Integer = 1
         For Each field In fields.Where(Function(f) FieldItems.ContainsKey(f))
             Dim item As New ToolStripMenuItem("Send to " & FieldItems(field)) With {.Name = "mnuField" & field, .Tag = field}

@@ -72,6 +72,7 @@ Namespace N3FJP.N3FJP
         Private fUpdateBandMode As Boolean = True
         Private fDelay As Integer = 1
 
+        Private fEnabled As Boolean
         Private client As TcpClient
         Private writer As StreamWriter
         Private ReadOnly sendLock As New Object
@@ -217,13 +218,15 @@ Namespace N3FJP.N3FJP
 #Region "Connection"
         ''' <summary>
         ''' Setting True connects to Host:Port (2 s timeout) and raises Status; setting False
-        ''' drops the connection and raises Status(False). Reading tells whether connected.
+        ''' drops the connection and raises Status(False). Reading gives what was set: whether
+        ''' connected is what Status tells.
         ''' </summary>
         Public Property Enabled As Boolean
             Get
-                Return client IsNot Nothing
+                Return fEnabled
             End Get
             Set(value As Boolean)
+                fEnabled = value
                 If value Then
                     If client Is Nothing Then Connect()
                 Else

@@ -29,7 +29,7 @@ Public Class LoggerTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         OnUi(Sub() If Main.N3FJPLog.Enabled Then Main.N3FJPToolStripMenuItem.PerformClick())
-        logger.Kill()
+        If Not logger.HasExited Then logger.Kill()
     End Sub
 
     Private Sub AssertLoggerGot(text As String)
@@ -45,6 +45,16 @@ Public Class LoggerTests
         Main.mnuCTXPopupText.Show(Main.RXbuffer, 1, 1)
         CType(Main.mnuCTXPopupText.Items("mnuField" & field), ToolStripMenuItem).PerformClick()
         Main.mnuCTXPopupText.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A left click on the RX text at a character, as the user's mouse does.
+    ''' </summary>
+    Private Shared Sub ClickRxText(index As Integer)
+        Dim p = Main.RXbuffer.GetPositionFromCharIndex(index)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, p.X + 1, p.Y + 2, 0)
+        Raise(Main.RXbuffer, "OnMouseDown", e)
+        Raise(Main.RXbuffer, "OnMouseUp", e)
     End Sub
 
     <Fact>
@@ -65,9 +75,20 @@ Public Class LoggerTests
                  AssertLoggerGot("<CONTROL>TXTENTRYRSTS</CONTROL><VALUE>599</VALUE>")
                  SendField("Bob", "TXTENTRYNAMER")
                  AssertLoggerGot("<CONTROL>TXTENTRYNAMER</CONTROL><VALUE>Bob</VALUE>")
-                 Main.SendToCounty1.Text = "Kent"
+                 ' A clicked word, whole from the first letter of the buffer; a county of one to three words.
+                 Main.RXbuffer.Text = "W9XYZ Prince George County de"
+                 ClickRxText(2)
+                 Assert.Equal("W9XYZ", Main.mnuSelectedText.Text)
+                 Main.mnuCTXPopupText.Close()
+                 ClickRxText(8)
+                 Assert.True(Main.SendToCounty.Available)
                  Main.SendToCounty1.PerformClick()
-                 AssertLoggerGot("<CONTROL>TXTENTRYCOUNTYR</CONTROL><VALUE>Kent</VALUE>")
+                 AssertLoggerGot("<CONTROL>TXTENTRYCOUNTYR</CONTROL><VALUE>Prince</VALUE>")
+                 Main.SendToCounty2.PerformClick()
+                 AssertLoggerGot("<CONTROL>TXTENTRYCOUNTYR</CONTROL><VALUE>Prince George</VALUE>")
+                 Main.SendToCounty3.PerformClick()
+                 AssertLoggerGot("<CONTROL>TXTENTRYCOUNTYR</CONTROL><VALUE>Prince George County</VALUE>")
+                 Main.mnuCTXPopupText.Close()
 
                  Main.btnLog.PerformClick()
                  AssertLoggerGot("<ACTION><VALUE>ENTER</VALUE>")
@@ -101,14 +122,23 @@ Public Class LoggerTests
     End Sub
 
     <Fact>
-    Sub ALoggerThatIsNotRunningLeavesItOff()
+    Sub ALoggerThatIsNotRunningOrStopsIsShownOff()
         OnUi(Sub()
                  StartProgram()
                  Main.N3FJPLog.Host = "127.0.0.1"
                  Main.N3FJPLog.Port = port + 1
                  Main.N3FJPToolStripMenuItem.PerformClick()
-                 Assert.False(Main.N3FJPLog.Enabled)
+                 Assert.False(Main.N3FJPToolStripMenuItem.Checked)
                  Assert.False(Main.btnLog.Visible)
+
+                 ' Still enabled, so the next click disables and the one after connects.
+                 Main.N3FJPToolStripMenuItem.PerformClick()
+                 Main.N3FJPLog.Port = port
+                 Main.N3FJPToolStripMenuItem.PerformClick()
+                 Assert.True(WaitFor(Function() Main.btnLog.Visible))
+                 logger.Kill()
+                 Assert.True(WaitFor(Function() Not Main.N3FJPToolStripMenuItem.Checked AndAlso Not Main.btnLog.Visible AndAlso Not Main.btnClear.Visible))
+                 Assert.Equal("CALNEBEX Digital Engine", Main.Text)
              End Sub)
     End Sub
 
