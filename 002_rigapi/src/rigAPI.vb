@@ -146,6 +146,11 @@ Public Class rigAPI
     Private polltimer As New Timers.Timer(1000)
     Private WithEvents OpenTimer As New Timers.Timer(10)
     Private RigCaps As New Dictionary(Of String, String)()
+    ''' <summary>
+    ''' Held for every Hamlib call on the handle, so poll's pool thread and the caller's thread never
+    ''' use it at once, and close() never frees it under a poll.
+    ''' </summary>
+    Private ReadOnly hamlibLock As New Object
 
     'Events
     Public Event RigConnected(status As Boolean)
@@ -448,7 +453,10 @@ Public Class rigAPI
             ' &H4000000 is the MAIN VFO and &H2000000 the SUB VFO, as in VFO2String. The cache is
             ' updated before the call, so it holds the new value even if the radio rejects it,
             ' until the next poll.
-            Dim ret = rig_set_freq(RIG_P, &H4000000, fRigFrequency_Main)
+            Dim ret As Integer
+            SyncLock hamlibLock
+                ret = rig_set_freq(RIG_P, &H4000000, fRigFrequency_Main)
+            End SyncLock
             If ret <> 0 Then
                 msg = GetErrorMessage(ret)
                 System.Windows.Forms.MessageBox.Show(msg)
@@ -465,7 +473,10 @@ Public Class rigAPI
             fRigFrequency_Sub = value
             Dim msg As String
 
-            Dim ret = rig_set_freq(RIG_P, &H2000000, fRigFrequency_Sub)
+            Dim ret As Integer
+            SyncLock hamlibLock
+                ret = rig_set_freq(RIG_P, &H2000000, fRigFrequency_Sub)
+            End SyncLock
             If ret <> 0 Then
                 msg = GetErrorMessage(ret)
                 System.Windows.Forms.MessageBox.Show(msg)
@@ -480,7 +491,10 @@ Public Class rigAPI
         End Get
         Set(value As RMode_t)
             fRigMode_Main = value
-            Dim ret = rig_set_mode(RIG_P, &H4000000, fRigMode_Main, 0)
+            Dim ret As Integer
+            SyncLock hamlibLock
+                ret = rig_set_mode(RIG_P, &H4000000, fRigMode_Main, 0)
+            End SyncLock
             If ret <> 0 Then
                 Dim msg = GetErrorMessage(ret)
                 System.Windows.Forms.MessageBox.Show(msg)
@@ -494,7 +508,10 @@ Public Class rigAPI
         Set(value As RMode_t)
             ' fRigMode_Sub is never polled, so it only reflects the last value set here.
             fRigMode_Sub = value
-            Dim ret = rig_set_mode(RIG_P, &H2000000, fRigMode_Sub, 0)
+            Dim ret As Integer
+            SyncLock hamlibLock
+                ret = rig_set_mode(RIG_P, &H2000000, fRigMode_Sub, 0)
+            End SyncLock
             If ret <> 0 Then
                 Dim msg = GetErrorMessage(ret)
                 System.Windows.Forms.MessageBox.Show(msg)
@@ -562,7 +579,9 @@ Public Class rigAPI
         Set(value As Int16)
             ftx = value
             ' Targets the main VFO. ftx keeps the new value whatever the call returns.
-            rig_set_ptt(RIG_P, &H4000000, ftx)
+            SyncLock hamlibLock
+                rig_set_ptt(RIG_P, &H4000000, ftx)
+            End SyncLock
         End Set
     End Property
 
@@ -576,21 +595,23 @@ Public Class rigAPI
             ' RXVFO is whatever the last poll read. &H1 or MAIN takes the first branch and &H2 or
             ' SUB the second. For any other value no command is sent, but fsplit has already
             ' changed until the next poll overwrites it.
-            If (RXVFO = &H1) Or (RXVFO = &H4000000) Then
-                If value = True Then
-                    rig_set_split_vfo(RIG_P, &H4000000, 1, &H2000000)
-                Else
-                    rig_set_split_vfo(RIG_P, &H4000000, 0, &H4000000)
-                End If
+            SyncLock hamlibLock
+                If (RXVFO = &H1) Or (RXVFO = &H4000000) Then
+                    If value = True Then
+                        rig_set_split_vfo(RIG_P, &H4000000, 1, &H2000000)
+                    Else
+                        rig_set_split_vfo(RIG_P, &H4000000, 0, &H4000000)
+                    End If
 
-            ElseIf (RXVFO = &H2) Or (RXVFO = &H2000000) Then
-                If value = True Then
-                    rig_set_split_vfo(RIG_P, &H2000000, 1, &H4000000)
-                Else
-                    rig_set_split_vfo(RIG_P, &H2000000, 0, &H2)
-                End If
+                ElseIf (RXVFO = &H2) Or (RXVFO = &H2000000) Then
+                    If value = True Then
+                        rig_set_split_vfo(RIG_P, &H2000000, 1, &H4000000)
+                    Else
+                        rig_set_split_vfo(RIG_P, &H2000000, 0, &H2)
+                    End If
 
-            End If
+                End If
+            End SyncLock
         End Set
     End Property
 
@@ -621,26 +642,28 @@ Public Class rigAPI
 
         Dim val As RMode_t
         Dim width As Int16
-        RIG_RESULT = rig_get_mode(RIG_P, &H4000000, val, width)
-        modes.Clear()
-        modes_t.Clear()
-        ' GetValues yields members in ascending unsigned order, starting with RIG_MODE_NONE, and i
-        ' counts that position. str_RMode_t must list names in the same order for names and values
-        ' to line up.
-        Dim vals As Array = System.Enum.GetValues(GetType(RMode_t))
-        Dim i As Integer = 0
-        For Each md As RMode_t In vals
-            ' Each mode is probed by really switching the radio, so its mode changes repeatedly
-            ' until the saved mode is set back.
-            RIG_RESULT = rig_set_mode(RIG_P, &H4000000, md, 0)
-            If RIG_RESULT = RigError.OK Then
-                modes.Add(str_RMode_t(i))
-                modes_t.Add(md)
-            End If
-            i += 1
-        Next
-        'restore current mode   
-        RIG_RESULT = rig_set_mode(RIG_P, &H4000000, val, 0)
+        SyncLock hamlibLock
+            RIG_RESULT = rig_get_mode(RIG_P, &H4000000, val, width)
+            modes.Clear()
+            modes_t.Clear()
+            ' GetValues yields members in ascending unsigned order, starting with RIG_MODE_NONE, and i
+            ' counts that position. str_RMode_t must list names in the same order for names and values
+            ' to line up.
+            Dim vals As Array = System.Enum.GetValues(GetType(RMode_t))
+            Dim i As Integer = 0
+            For Each md As RMode_t In vals
+                ' Each mode is probed by really switching the radio, so its mode changes repeatedly
+                ' until the saved mode is set back.
+                RIG_RESULT = rig_set_mode(RIG_P, &H4000000, md, 0)
+                If RIG_RESULT = RigError.OK Then
+                    modes.Add(str_RMode_t(i))
+                    modes_t.Add(md)
+                End If
+                i += 1
+            Next
+            'restore current mode   
+            RIG_RESULT = rig_set_mode(RIG_P, &H4000000, val, 0)
+        End SyncLock
         ' Handlers receive the live list, which later GetModes or ProcessCaps calls clear and
         ' refill.
         RaiseEvent OnModeList(modes)
@@ -663,7 +686,8 @@ Public Class rigAPI
     End Function
     ''' <summary>
     ''' fstate is cleared and the poll timer stopped before the handle is closed, so later ticks
-    ''' return at once. Exceptions are swallowed and RigConnected(False) is raised in every case.
+    ''' return at once; a tick already in poll finishes its calls before the handle is closed.
+    ''' Exceptions are swallowed and RigConnected(False) is raised in every case.
     ''' </summary>
     Sub close()
 
@@ -671,9 +695,11 @@ Public Class rigAPI
             fstate = False
 
             polltimer.Stop()
-            rig_close(RIG_P)
-            rig_cleanup(RIG_P)
-            RIG_P = IntPtr.Zero
+            SyncLock hamlibLock
+                rig_close(RIG_P)
+                rig_cleanup(RIG_P)
+                RIG_P = IntPtr.Zero
+            End SyncLock
             Connected = False
         Catch ex As Exception
             fstate = False
@@ -856,12 +882,15 @@ Public Class rigAPI
 
         ' VFO 1 is VFOA (see VFO2String). Only the A-side fields of rigres are filled; FreqB and
         ' ModeB keep their defaults. Each call overwrites RIG_RESULT, so only the PTT call's
-        ' status is kept.
-        RIG_RESULT = rig_get_freq(RIG_P, 1, frequency)
-        RIG_RESULT = rig_get_mode(RIG_P, 1, mode, width)
-        RIG_RESULT = rig_get_vfo(RIG_P, frxvfo)
-        RIG_RESULT = rig_get_split_vfo(RIG_P, 1, split, ftxvfo)
-        RIG_RESULT = rig_get_ptt(RIG_P, 1, ptt)
+        ' status is kept. close() may have run since the check above.
+        SyncLock hamlibLock
+            If Not fstate Then Return
+            RIG_RESULT = rig_get_freq(RIG_P, 1, frequency)
+            RIG_RESULT = rig_get_mode(RIG_P, 1, mode, width)
+            RIG_RESULT = rig_get_vfo(RIG_P, frxvfo)
+            RIG_RESULT = rig_get_split_vfo(RIG_P, 1, split, ftxvfo)
+            RIG_RESULT = rig_get_ptt(RIG_P, 1, ptt)
+        End SyncLock
         fRigFrequency_Main = frequency
         fRigMode_Main = mode
         rigres.ModeA = ModeToString(mode)
@@ -1012,7 +1041,7 @@ Public Class rigAPI
                 Dim rd As New rigdef
                 rd.rignumber = Integer.Parse(line.Substring(0, 8).Trim)
                 rd.manufacture = line.Substring(8, 23).Trim
-                rd.model = line.Substring(23, 24).Trim
+                rd.model = line.Substring(31, 24).Trim
                 rd.version = line.Substring(55, 16).Trim
                 rd.status = line.Substring(71).Trim
                 rigdefs.Add(rd)

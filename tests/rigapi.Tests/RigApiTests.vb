@@ -48,17 +48,20 @@ Public Class RigApiTests
     Sub ConfigureShowsStoredSettingsAndStoresTheChosenIcom()
         rig.Rig_NetPort = "4599"
         Dim shown As String = ""
+        Dim wholeModel As Integer = -1
         Using owner As New Form
             WithModals(Sub() rig.Configure(owner),
                        Sub(f)
                            Dim rigs = CType(f.Controls.Find("lstRigs", True)(0), ListBox)
                            shown = f.Controls.Find("cboPort", True)(0).Text & " " & f.Controls.Find("txtNetPort", True)(0).Text & " " & CStr(rigs.SelectedItem)
+                           wholeModel = rigs.FindStringExact("Yaesu MARK-V Field FT-1000MP (1025)")
                            rigs.SelectedIndex = rigs.FindStringExact("Icom IC-7300 (3073)")
                            shown &= " civ=" & f.Controls.Find("txtCIV", True)(0).Text
                            CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
                        End Sub)
         End Using
         Assert.Equal("Network 4599 Hamlib Dummy (1) civ=94", shown)
+        Assert.True(wholeModel >= 0, "a model name longer than 16 characters is cut")
         Assert.Equal(3073, rig.Rig_Model)
         Assert.Equal("IC-7300", rig.Rig_ModelName)
         Assert.Equal("94", rig.Rig_CIVAddress)
