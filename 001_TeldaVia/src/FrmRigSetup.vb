@@ -147,7 +147,6 @@ Public Class FrmRigSetup
               PSK2.Leave,
               PSK125.Leave,
               PSK70.Leave,
-              PSK23.Leave,
               PSK30.Leave,
               RTTY160.Leave,
               RTTY80.Leave,
@@ -163,7 +162,6 @@ Public Class FrmRigSetup
               RTTY70.Leave,
               RTTY60.Leave,
               RTTY10.Leave,
-              RTTY23.Leave,
               MFSK160.Leave,
               MFSK80.Leave,
               MFSK60.Leave,
@@ -177,8 +175,7 @@ Public Class FrmRigSetup
               MFSK125.Leave,
               MFSK70.Leave,
               MFSK30.Leave,
-              MFSK10.Leave,
-              MFSK23.Leave
+              MFSK10.Leave
 
         Dim t As TextBox = DirectCast(sender, TextBox)
 

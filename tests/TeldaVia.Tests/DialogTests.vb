@@ -71,6 +71,9 @@ Public Class DialogTests
                                                Raise(psk30, "OnLeave")
                                                afterRefusal = psk30.Text
                                                psk30.Text = "10.141"
+                                               Dim psk23 = Find(Of TextBox)(f, "PSK23")
+                                               psk23.Text = "1296.5"
+                                               Raise(psk23, "OnLeave")
                                                Find(Of Button)(f, "btnBandButtons").PerformClick()
                                                Find(Of Button)(f, "Button1").PerformClick()
                                            Else
@@ -82,6 +85,7 @@ Public Class DialogTests
                  Assert.Equal("", afterRefusal)
                  Assert.Equal({"Frequency value must be a decimal number < 450 Mhz", "Frequency value must be a decimal number < 450 Mhz"}, msgs)
                  Assert.Equal(10.141, MySettings.AnchorFreqPSK(4))
+                 Assert.Equal(1296.5, MySettings.AnchorFreqPSK(14))
                  Assert.False(MySettings.BandbuttonsEnable(2))
                  Assert.True(MySettings.BandbuttonsEnable(3))
              End Sub)
