@@ -215,7 +215,6 @@ Partial Class FrmN3FJPCocnfig
         'udDelay
         '
         Me.udDelay.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.udDelay.AutoSize = True
         Me.udDelay.Location = New System.Drawing.Point(190, 7)
         Me.udDelay.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
         Me.udDelay.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
@@ -240,7 +239,7 @@ Partial Class FrmN3FJPCocnfig
         '
         Me.TableLayoutPanel1.ColumnCount = 3
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 49.99999!))
-        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.00001!))
         Me.TableLayoutPanel1.Controls.Add(Me.Label1, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.cbHideRigBar, 2, 4)

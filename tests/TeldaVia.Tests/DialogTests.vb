@@ -107,12 +107,19 @@ Public Class DialogTests
                             End Sub)
                  Assert.Equal("N0CALL", shownCall)
                  Assert.Equal("Springfield", MySettings.QTH)
+                 Dim cramped As String = ""
                  WithModals(Sub() Main.mnuN3FJPConfig.PerformClick(),
                             Sub(f)
+                                For Each name In {"txtPort", "btnOK", "btnCancel", "udDelay"}
+                                    Dim c = Find(Of Control)(f, name)
+                                    Dim r = f.RectangleToClient(c.Parent.RectangleToScreen(c.Bounds))
+                                    If c.Width < 30 OrElse Not f.ClientRectangle.Contains(r) Then cramped &= name & " "
+                                Next
                                 Find(Of TextBox)(f, "txtPort").Text = "1234"
                                 Find(Of CheckBox)(f, "cbAutoTab").Checked = True
                                 Find(Of Button)(f, "btnOK").PerformClick()
                             End Sub)
+                 Assert.Equal("", cramped)
                  Assert.Equal(1234, Main.N3FJPLog.Port)
                  Assert.True(Main.N3FJPLog.AutoTab)
              End Sub)
