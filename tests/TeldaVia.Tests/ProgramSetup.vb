@@ -74,7 +74,11 @@ Public Module ProgramSetup
 
     Public Sub StopProgram()
         If Global.TeldaVia.My.MyProject.Forms.m_Form1 IsNot Nothing Then
-            Global.TeldaVia.My.MyProject.Forms.Form1.Close()
+            Dim closing = Global.TeldaVia.My.MyProject.Forms.Form1
+            closing.Close()
+            ' Form1 does not dispose its components, so its timers (the 30 s network watch among
+            ' them) would tick on in the closed form; the program ends with it, a test run does not.
+            CType(GetType(Form1).GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(closing), IDisposable).Dispose()
             Global.TeldaVia.My.MyProject.Forms.Form1 = Nothing
             Application.DoEvents()
         End If
