@@ -709,8 +709,8 @@ Public Class rigAPI
 
     End Sub
     Private Sub DumpCaps()
-        ' The path is fixed to drive C, while PopulateRigDefs uses the executable's drive.
-        Dim exe = "c:\hamlib\bin\rigctl.exe"
+        ' The executable's drive, as in PopulateRigDefs.
+        Dim exe = drive & "\hamlib\bin\rigctl.exe"
         ' -u makes rigctl print the capability dump for this model, which ProcessCaps parses.
         Dim args = "-m " & Rig_Model.ToString & " -u"
         Dim pi As New ProcessStartInfo
@@ -726,6 +726,7 @@ Public Class rigAPI
         ' blocked.
         Dim output = p.StandardOutput.ReadToEnd
         p.WaitForExit()
+        p.Dispose()
         ProcessCaps(output)
 
     End Sub
@@ -948,8 +949,10 @@ Public Class rigAPI
             msg = " invalid configuration (serial,..)"
         Case RigError.MemoryShortage
             msg = "memory shortage"
-        Case RigError.FunctionNotAvailable
+        Case RigError.NotImplemented
             msg = "function not implemented, but will be"
+        Case RigError.FunctionNotAvailable
+            msg = "Function not available"
         Case RigError.Timeout
             msg = "communication timed out"
 

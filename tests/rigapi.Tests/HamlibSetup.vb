@@ -5,9 +5,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Lays the hamlib folders where rigAPI looks under Mono: "&lt;drive&gt;\hamlib" (drive being the
 ''' first two characters of the executable's path) with bin\rigctl.exe linked to Debian's rigctl
-''' and the shipped icomradios.csv. DumpCaps' "c:\hamlib\bin\rigctl.exe" is, for Mono's process
-''' start, a file of that literal name in the working folder that it then runs as the folder path
-''' "c:/hamlib/bin/rigctl.exe" below the working folder, so both are laid there.
+''' and the shipped icomradios.csv.
 ''' </summary>
 Public Module HamlibSetup
 
@@ -37,14 +35,11 @@ Public Module HamlibSetup
     Public Sub LayHamlib()
         Directory.CreateDirectory(Drive & "/hamlib/bin")
         Link(Drive & "/hamlib/bin/rigctl.exe")
-        Directory.CreateDirectory("c:/hamlib/bin")
-        Link(Path.Combine(Environment.CurrentDirectory, "c:/hamlib/bin/rigctl.exe"))
-        Link(Path.Combine(Environment.CurrentDirectory, "c:\hamlib\bin\rigctl.exe"))
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "icomradios.csv"), Drive & "/hamlib/icomradios.csv", True)
     End Sub
 
     ''' <summary>
-    ''' Always made anew: with MONO_IOMAP the literal name and the folder path look alike to File.
+    ''' Links target to Debian's rigctl, made anew each time.
     ''' </summary>
     Private Sub Link(target As String)
         Process.Start("ln", "-sf /usr/bin/rigctl """ & target & """").WaitForExit()
