@@ -225,17 +225,17 @@ Public Class ClsSettings
     Sub New()
 
         Me.FileName = ConfigFile
-        If System.IO.File.Exists(ConfigFile) Then
-            MyBase.Load(FileName)
-        End If
 
         Dim xi As Integer
-        ' This runs after Load, so every MacroDef slot is empty when ImportOldXML starts, whatever
-        ' the file held.
+        ' Every MacroDef slot starts empty; Load then brings back the macros the file holds.
         For xi = 0 To 99
             MacroDef(0, xi) = ""
             MacroDef(1, xi) = ""
         Next
+
+        If System.IO.File.Exists(ConfigFile) Then
+            MyBase.Load(FileName)
+        End If
 
         ' Conversion runs on first use and whenever the loaded file still holds True. ImportOldXML
         ' writes through MySettings, so that is this instance while it imports.

@@ -237,6 +237,7 @@ Partial Public Class Form1
                 End If
 
             Catch ex As Exception
+                mIsTinyFSK = False
                 MessageBox.Show(ex.Message)
             End Try
         End Set
@@ -262,10 +263,10 @@ Partial Public Class Form1
                     ' The pause after Open gives the device time before the first command is sent.
                     System.Threading.Thread.Sleep(500)
 
-                    If WinKeyTest() Then
+                    If WinKeyTest() AndAlso WinKeyOpen() Then
                         ' Defaults are written only when the keyer opens and its major firmware
                         ' version is 31 or higher.
-                        If WinKeyOpen() And wk_majorversion >= 31 Then
+                        If wk_majorversion >= 31 Then
 
                             WinKeyWriteDefaults()
                             mnuWinkey.Text = wk_chipname & wk_majorversion.ToString & "." & wk_minorversion.ToString("00")
@@ -282,24 +283,26 @@ Partial Public Class Form1
                         mIsWinKey = False
                     End If
 
-                    If Not MySettings.WinKeyCOMPort.ToUpper.StartsWith("COM") Then
-                        Wf.cboMode.SelectedItem = "rtty-L"
-                    End If
-
                 Catch ex As Exception
+                    mIsWinKey = False
                     MessageBox.Show(ex.Message)
                 End Try
 
 
             Else
 
-                If WinKey IsNot Nothing Then
+                If WinKey IsNot Nothing AndAlso WinKey.IsOpen Then
                     WinKey.DiscardInBuffer()
                     WinKey.DiscardOutBuffer()
                     WinKeyClose()
                     WinKey.Dispose()
                 End If
                 mnuWinkey.Visible = False
+
+                ' Choosing a port that is not a COM port switches the waterfall mode to rtty-L.
+                If Not MySettings.WinKeyCOMPort.ToUpper.StartsWith("COM") Then
+                    Wf.cboMode.SelectedItem = "rtty-L"
+                End If
 
 
             End If

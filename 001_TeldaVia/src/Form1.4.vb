@@ -121,10 +121,10 @@ Partial Public Class Form1
 
                             Do Until objReader.EndOfStream()
                                 Line = objReader.ReadLine()
-                                ' File lines are joined with vbCrLf after the line-break
-                                ' conversion above has already run, so they reach the sender as
-                                ' CRLF.
-                                tmpsp = tmpsp & Line & vbCrLf
+                                ' File lines are joined after the line-break conversion above has
+                                ' already run: with "}" for WinKey, else with CRLF, which reaches
+                                ' the sender as is.
+                                tmpsp = tmpsp & Line & If(IsWinKey, "}", vbCrLf)
                             Loop
 
                             objReader.Close()
@@ -163,18 +163,22 @@ Partial Public Class Form1
                     ' a 100-character WinKey macro keeps this loop running for about 10 s. At 50
                     ' ms per byte, TinyFSK takes about 5 s.
                     sComplete = System.Text.Encoding.ASCII.GetBytes(texttosendwithmacro.ToUpper)
-                    For Each CComplete As Byte In sComplete
-                        If IsTinyFSK Then
-                            TinyFSK.Write(sComplete, i, 1)
-                            Thread.Sleep(50)
-                        Else
-                            WinKey.Write(sComplete, i, 1)
-                            Thread.Sleep(100)
-                        End If
+                    Try
+                        For Each CComplete As Byte In sComplete
+                            If IsTinyFSK Then
+                                TinyFSK.Write(sComplete, i, 1)
+                                Thread.Sleep(50)
+                            Else
+                                WinKey.Write(sComplete, i, 1)
+                                Thread.Sleep(100)
+                            End If
 
-                        i = i + 1
-                        Application.DoEvents()
-                    Next
+                            i = i + 1
+                            Application.DoEvents()
+                        Next
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message)
+                    End Try
                 End If
             End If
         End If
@@ -390,8 +394,10 @@ Partial Public Class Form1
                         Exit For
                     End If
                 Next
-                For j = i To c
-                    If Mid(t, j, 1) = " " Or Mid(t, j, 1) = vbLf Or Mid(t, j, 1) = "." Or Mid(t, j, 1) = "-" Or Mid(t, j, 1) = "<" Or Mid(t, j, 1) = ">" Or Mid(t, j, 1) = "," Or Mid(t, j, 1) = "?" Or Mid(t, j, 1) = ";" Or Mid(t, j, 1) = ":" Or Mid(t, j, 1) = "~" Or Mid(t, j, 1) = "@" Or Mid(t, j, 1) = "!" Or j = c Then
+                ' The end is searched from the clicked character; with no separator after it, the word
+                ' runs to the last character.
+                For j = i + 1 To c + 1
+                    If Mid(t, j, 1) = " " Or Mid(t, j, 1) = vbLf Or Mid(t, j, 1) = "." Or Mid(t, j, 1) = "-" Or Mid(t, j, 1) = "<" Or Mid(t, j, 1) = ">" Or Mid(t, j, 1) = "," Or Mid(t, j, 1) = "?" Or Mid(t, j, 1) = ";" Or Mid(t, j, 1) = ":" Or Mid(t, j, 1) = "~" Or Mid(t, j, 1) = "@" Or Mid(t, j, 1) = "!" Or j > c Then
                         [End] = j + 1
                         Exit For
                     End If

@@ -373,7 +373,7 @@ Partial Class Form1
         '
         Me.ResyncWaterfallToolStripMenuItem.Image = My.Resources.Resources.reload
         Me.ResyncWaterfallToolStripMenuItem.Name = "ResyncWaterfallToolStripMenuItem"
-        Me.ResyncWaterfallToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F7
+        Me.ResyncWaterfallToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F7), System.Windows.Forms.Keys)
         Me.ResyncWaterfallToolStripMenuItem.Size = New System.Drawing.Size(268, 22)
         Me.ResyncWaterfallToolStripMenuItem.Text = "Resync Waterfall"
         '

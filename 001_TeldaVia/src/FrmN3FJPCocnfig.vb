@@ -27,10 +27,15 @@ Public Class FrmN3FJPCocnfig
     ''' Settings are written only on OK. btnOK's DialogResult closes the form after this handler.
     ''' </summary>
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        ' Nothing is saved, and the dialog stays open, until the port is a whole number.
+        Dim port As Integer
+        If Not Integer.TryParse(txtPort.Text, port) Then
+            MessageBox.Show("Port number must be an integer value")
+            DialogResult = DialogResult.None
+            Return
+        End If
         Form1.N3FJPLog.Host = txtHost.Text
-        ' Integer.Parse throws on empty, non-numeric or out-of-range port text. Host is already
-        ' stored by then, and the values below are not.
-        Form1.N3FJPLog.Port = Integer.Parse(txtPort.Text)
+        Form1.N3FJPLog.Port = port
         Form1.N3FJPLog.AutoTab = cbAutoTab.Checked
         Form1.N3FJPLog.SendMode = cbSendMode.Checked
         Form1.N3FJPLog.CATTransmit = cbTXRX.Checked

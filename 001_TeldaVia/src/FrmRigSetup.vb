@@ -97,7 +97,7 @@ Public Class FrmRigSetup
 
         ' set up anchor frequency text boxes
         For i As Integer = 0 To 14
-            ' Both ToString here and Double.Parse in Button1_Click use the current culture.
+            ' ToString here, the Leave check and Double.Parse in Button1_Click use the current culture.
             AnchorFreqPSK(i).Text = globalStuff.MySettings.AnchorFreqPSK(i).ToString
             AnchorFreqRTTY(i).Text = globalStuff.MySettings.AnchorFreqRTTY(i).ToString
             AnchorFreqMFSK(i).Text = globalStuff.MySettings.AnchorFreqMFSK(i).ToString
@@ -147,6 +147,7 @@ Public Class FrmRigSetup
               PSK2.Leave,
               PSK125.Leave,
               PSK70.Leave,
+              PSK23.Leave,
               PSK30.Leave,
               RTTY160.Leave,
               RTTY80.Leave,
@@ -162,6 +163,7 @@ Public Class FrmRigSetup
               RTTY70.Leave,
               RTTY60.Leave,
               RTTY10.Leave,
+              RTTY23.Leave,
               MFSK160.Leave,
               MFSK80.Leave,
               MFSK60.Leave,
@@ -175,7 +177,8 @@ Public Class FrmRigSetup
               MFSK125.Leave,
               MFSK70.Leave,
               MFSK30.Leave,
-              MFSK10.Leave
+              MFSK10.Leave,
+              MFSK23.Leave
 
         Dim t As TextBox = DirectCast(sender, TextBox)
 
@@ -185,9 +188,10 @@ Public Class FrmRigSetup
                             MessageBoxIcon.Error)
             t.Focus()
         Else
-            ' en-US parsing makes '.' the decimal separator whatever the locale. For example,
-            ' "14.070" gives 14.07 and passes, "450" passes, and "450.1" is rejected.
-            If (Double.Parse(t.Text, CultureInfo.CreateSpecificCulture("en-US")) > 450) Then
+            ' Parsed in the current culture, as the boxes are shown and saved. For example, in
+            ' en-US "14.070" gives 14.07 and passes, "450" passes, and "450.1" is rejected. The
+            ' 23cm boxes (1296 MHz) are checked as numbers only.
+            If Not t.Name.EndsWith("23") AndAlso Double.Parse(t.Text) > 450 Then
                 t.Clear()
                 MessageBox.Show("Frequency value must be a decimal number < 450 Mhz", "Frequecny Error", MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)

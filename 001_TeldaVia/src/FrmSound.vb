@@ -53,6 +53,12 @@ Public Class FrmSound
     End Sub
 
     Private Sub BtnAccept_Click(sender As Object, e As EventArgs) Handles btnAccept.Click
+        ' Nothing is saved, and the dialog stays open, until the three frequency boxes are numbers.
+        If Not IsNumeric(txtCenterFreq.Text) Or Not IsNumeric(txtWFStart.Text) Or Not IsNumeric(txtFSKMark.Text) Then
+            MessageBox.Show(Me, "Center frequency, waterfall start and FSK mark must be integer values")
+            DialogResult = DialogResult.None
+            Return
+        End If
         MySettings.ComPortDTR = cbDTR.Checked
         MySettings.ComPortRTS = cbRTS.Checked
         MySettings.COMPort = cboComport.SelectedItem
@@ -103,7 +109,7 @@ Public Class FrmSound
     End Sub
 
     Private Sub TxtCenterFreq_Leave(sender As Object, e As EventArgs) Handles txtCenterFreq.Leave
-        If Not IsNumeric(txtCenterFreq.Text) Then
+        If Not IsNumeric(txtCenterFreq.Text) OrElse CInt(txtCenterFreq.Text) < 300 OrElse CInt(txtCenterFreq.Text) > 2500 Then
             MessageBox.Show("Frequency must be an integer value between 300 and 2500")
             txtCenterFreq.Focus()
         End If

@@ -68,7 +68,7 @@ Public Class FrmWaterFall
                                       "MFSK (LSB) 16 Tone", _
                                       "MFSK (USB) 16 Tone", _
                                       "QPSK (LSB): Compatiable with MCBS Languages", _
-                                      "QPSK (LSB): Compatiable with MCBS Languages"}
+                                      "QPSK (USB): Compatiable with MCBS Languages"}
 
     Dim mRTTYDemod As Integer = 0
 
@@ -474,17 +474,23 @@ Public Class FrmWaterFall
 
         Select Case wd
             Case 500
-                ' Only the 2000 Hz case moves the base frequency. The view starts 1000 Hz below
-                ' the carrier, clamped at 0. A carrier at 1500 Hz shows 500 to 2500 Hz, and a
+                ' The 500, 1000 and 2000 Hz views start half their width below the carrier,
+                ' clamped at 0. At 2000 Hz a carrier at 1500 Hz shows 500 to 2500 Hz, and a
                 ' carrier at 800 Hz shows 0 to 2000 Hz.
-                Dim basefreq As Integer = mm.wRxCarrier(0) - 1000
+                Dim basefreq As Integer = mm.wRxCarrier(0) - 250
+                If basefreq < 0 Then basefreq = 0
                 mmv.wWidthFreq() = 500
                 mmw.wWidthFreq() = 500
+                mmv.wBaseFreq() = basefreq
+                mmw.wBaseFreq() = basefreq
                 MySettings.WaterFallWidth = 500
             Case 1000
-                Dim basefreq As Integer = mm.wRxCarrier(0) - 1000
+                Dim basefreq As Integer = mm.wRxCarrier(0) - 500
+                If basefreq < 0 Then basefreq = 0
                 mmv.wWidthFreq() = 1000
                 mmw.wWidthFreq() = 1000
+                mmv.wBaseFreq() = basefreq
+                mmw.wBaseFreq() = basefreq
                 MySettings.WaterFallWidth = 1000
             Case 2000
                 Dim basefreq As Integer = mm.wRxCarrier(0) - 1000
@@ -679,7 +685,7 @@ Public Class FrmWaterFall
         If Form1.frmChannelEnable(channel) = False Then
             Form1.frmChannels(channel) = New FrmSubChannel
             mm.wRxCarrier(channel + 1) = freq
-            If Not cboMode.SelectedIndex = 7 Then
+            If cboMode.SelectedIndex < 7 Then
                 mm.strMode(channel + 1) = cboMode.SelectedItem
             Else
                 mm.strMode(channel + 1) = "rtty-L"
@@ -1191,10 +1197,8 @@ Public Class FrmWaterFall
                 mm.SetTX(2)
             Case 5
                 mm.SendCWID(MySettings.CWID)
-            ' Bitwise and logical operators inside a Case expression are evaluated as a value, not
-            ' as a condition, so this Case matches only whatever number that expression yields.
-            Case 8 And (mm.wBufferCount > 0) ' Backspace allows us to reuse the last character
-                mm.wBufferCount -= 1
+            Case 8 ' Backspace allows us to reuse the last character
+                If mm.wBufferCount > 0 Then mm.wBufferCount -= 1
             Case Else
                 mm.SendChar(c)
         End Select

@@ -449,10 +449,10 @@ Module Module1
 
         For Each scrn As Screen In Screen.AllScreens
             If scrn.Bounds.Y + scrn.Bounds.Height > screenY Then
-                screenY += (scrn.Bounds.Height + scrn.Bounds.Y)
+                screenY = (scrn.Bounds.Height + scrn.Bounds.Y)
             End If
             If scrn.Bounds.X + scrn.Bounds.Width > screenX Then
-                screenX += (scrn.Bounds.Width + scrn.Bounds.X)
+                screenX = (scrn.Bounds.Width + scrn.Bounds.X)
             End If
         Next
 

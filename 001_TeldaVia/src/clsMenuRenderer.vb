@@ -35,6 +35,7 @@ Public Class clsMenuRenderer
             clrHorBG_GrayBlue, clrHorBG_White, LinearGradientMode.Horizontal)
         ' Draw the Gradient-Filled Rectangle
         e.Graphics.FillRectangle(bgBrush, e.AffectedBounds)
+        bgBrush.Dispose()
     End Sub
 
     ' Change the ImageMargin area of the MenuStrip to gradient
@@ -68,6 +69,11 @@ Public Class clsMenuRenderer
         e.Graphics.FillRectangle(sdwBrush, sdwRect)
 
         e.Graphics.DrawRectangle(borderPen, fullBorderRect)
+        bgBrush.Dispose()
+        bdrBrush.Dispose()
+        sdwBrush.Dispose()
+        fillBrush.Dispose()
+        borderPen.Dispose()
     End Sub
 
     ' Change the look of the ToolstripItem when it is checked and/or not selected
@@ -108,6 +114,8 @@ Public Class clsMenuRenderer
             ' Redraw the image
             e.Graphics.DrawImage(e.Image, New Point(5, 3))
         End If
+        backBrush.Dispose()
+        innerBrush.Dispose()
     End Sub
 
     ' Change the look of the ToolstripSeparator
@@ -123,6 +131,8 @@ Public Class clsMenuRenderer
 
         e.Graphics.FillRectangle(bdrBrush, bdrRect)
         e.Graphics.FillRectangle(sdwBrush, sdwRect)
+        bdrBrush.Dispose()
+        sdwBrush.Dispose()
     End Sub
 
     ' Change the color of the arrow
@@ -151,6 +161,8 @@ Public Class clsMenuRenderer
                     bgRect.Width, bgRect.Height + 1, 4, clrToolstripBtn_Border)
                 DrawRoundedRectangle(e.Graphics, bgRect.Left - 2, bgRect.Top - 2, _
                    bgRect.Width + 2, bgRect.Height + 3, 4, White)
+                bgBrush.Dispose()
+                bdrBrush.Dispose()
                 e.Item.ForeColor = Color.Black ' Text color
             ElseIf e.Item.IsOnDropDown AndAlso e.Item.Selected Then
                 Dim bgRect As New Rectangle(4, 2, e.Item.Width - 6, e.Item.Height - 4)
@@ -160,6 +172,8 @@ Public Class clsMenuRenderer
                 e.Graphics.FillRectangle(bgBrush, bgRect)
                 DrawRoundedRectangle(e.Graphics, bgRect.Left - 1, bgRect.Top - 1, _
                     bgRect.Width, bgRect.Height + 1, 6, clrSelectedBG_Border)
+                bgBrush.Dispose()
+                bdrBrush.Dispose()
                 e.Item.ForeColor = Color.Black ' Text color
             End If
 
@@ -174,6 +188,8 @@ Public Class clsMenuRenderer
                     bgRect1.Width, bgRect1.Height + 1, 4, clrSelectedBG_Drop_Border)
                 DrawRoundedRectangle(e.Graphics, bgRect1.Left - 2, bgRect1.Top - 2, _
                    bgRect1.Width + 2, bgRect1.Height + 3, 4, White)
+                bgBrush1.Dispose()
+                bdrBrush1.Dispose()
                 e.Item.ForeColor = Color.Black ' Text color
             End If
         End If

@@ -20,6 +20,8 @@ Public Class clsToolStripRender
         Dim shadowRect As New Rectangle(0, e.ToolStrip.Height - 2, e.ToolStrip.Width, 1)
         e.Graphics.FillRectangle(bgBrush, e.AffectedBounds)
         e.Graphics.FillRectangle(shdwBrush, shadowRect)
+        bgBrush.Dispose()
+        shdwBrush.Dispose()
     End Sub
 
     ' When redrawing the buttons, provide custom visual state change
@@ -35,6 +37,8 @@ Public Class clsToolStripRender
             Dim borderBrush As New SolidBrush(clrToolstripBtn_Border)
             e.Graphics.FillRectangle(borderBrush, bgRect)
             e.Graphics.FillRectangle(bgBrush, fillRect)
+            bgBrush.Dispose()
+            borderBrush.Dispose()
         End If
         ' Checked after the hover state so the pressed colours paint over it. The gradient is
         ' inset one pixel, leaving a border-coloured edge on the left and top.
@@ -46,6 +50,8 @@ Public Class clsToolStripRender
             Dim borderBrush As New SolidBrush(clrToolstripBtn_Border)
             e.Graphics.FillRectangle(borderBrush, bgRect)
             e.Graphics.FillRectangle(bgBrush, fillRect)
+            bgBrush.Dispose()
+            borderBrush.Dispose()
         End If
     End Sub
 

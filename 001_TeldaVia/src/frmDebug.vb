@@ -100,23 +100,22 @@ Public Class FrmDebug
 
     Private Sub BtnEmail_Click(sender As Object, e As EventArgs) Handles btnEmail.Click
         Try
-            Dim SmtpServer As New System.Net.Mail.SmtpClient
-            Dim mail As New Net.Mail.MailMessage
-            SmtpServer.UseDefaultCredentials = True
-            SmtpServer.Port = 587
-            SmtpServer.EnableSsl = True
-            SmtpServer.Host = "smtp.gmail.com"
+            Using SmtpServer As New System.Net.Mail.SmtpClient, mail As New Net.Mail.MailMessage
+                SmtpServer.UseDefaultCredentials = True
+                SmtpServer.Port = 587
+                SmtpServer.EnableSsl = True
+                SmtpServer.Host = "smtp.gmail.com"
 
-            mail = New Net.Mail.MailMessage()
-            ' The sender address comes from the user's settings, and an invalid value throws into
-            ' the handler below.
-            mail.From = New System.Net.Mail.MailAddress(globalstuff.MySettings.EMail)
-            mail.To.Add("support@mailbox.example")
-            mail.Subject = "Email Sending"
-            mail.IsBodyHtml = False
-            mail.Body = rtfError.Text
-            SmtpServer.Send(mail)
-            MsgBox("Mail Sent")
+                ' The sender address comes from the user's settings, and an invalid value throws into
+                ' the handler below.
+                mail.From = New System.Net.Mail.MailAddress(globalstuff.MySettings.EMail)
+                mail.To.Add("support@mailbox.example")
+                mail.Subject = "Email Sending"
+                mail.IsBodyHtml = False
+                mail.Body = rtfError.Text
+                SmtpServer.Send(mail)
+                MsgBox("Mail Sent")
+            End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

@@ -10,12 +10,13 @@ Public Class frmTenxConfig
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         ' Nothing is saved, and the dialog stays open, until the port passes this check.
-        If Not IsNumeric(edPort.Text) Then
+        Dim port As Integer
+        If Not Integer.TryParse(edPort.Text, port) OrElse port < 1 OrElse port > 65535 Then
             MessageBox.Show("Port numebrmust be an integer value")
             Return
         End If
         MySettings.TenxHost = edHost.Text
-        MySettings.TenxPort = CInt(edPort.Text)
+        MySettings.TenxPort = port
         ' Setting DialogResult closes the dialog; Cancel closes it without saving.
         DialogResult = DialogResult.OK
     End Sub

@@ -7,7 +7,7 @@ Public Class DialogTests
         OnUi(Sub()
                  StartProgram()
                  Dim listed As String = ""
-                 WithModals(Sub() Main.SoundToolStripMenuItem.PerformClick(),
+                 Dim msgs = WithModals(Sub() Main.SoundToolStripMenuItem.PerformClick(),
                             Sub(f)
                                 Dim devIn = Find(Of ComboBox)(f, "cboDeviceIn")
                                 listed = String.Join(",", devIn.Items.Cast(Of String))
@@ -18,8 +18,13 @@ Public Class DialogTests
                                 Dim table = Find(Of TableLayoutPanel)(f, "TableLayoutPanel2")
                                 Dim caption = table.Controls.OfType(Of Label).First(Function(l) l.Text = "AFC Level")
                                 CObj(table.GetControlFromPosition(0, table.GetRow(caption) + 1)).Value = 30
+                                Find(Of TextBox)(f, "txtFSKMark").Text = ""
+                                Find(Of Button)(f, "btnAccept").PerformClick()
+                                Find(Of TextBox)(f, "txtFSKMark").Text = "2125"
                                 Find(Of Button)(f, "btnAccept").PerformClick()
                             End Sub)
+                 Assert.Equal({"Center frequency, waterfall start and FSK mark must be integer values"}, msgs)
+                 Assert.Equal(2125, MySettings.FSKMark)
                  Assert.Equal("Stand-in Capture", listed)
                  Assert.Equal("Stand-in Capture", MySettings.DeviceInName)
                  Assert.True(MySettings.ComPortDTR)
@@ -72,6 +77,8 @@ Public Class DialogTests
                                                afterRefusal = psk30.Text
                                                psk30.Text = "10.141"
                                                Dim psk23 = Find(Of TextBox)(f, "PSK23")
+                                               psk23.Text = "abc"
+                                               Raise(psk23, "OnLeave")
                                                psk23.Text = "1296.5"
                                                Raise(psk23, "OnLeave")
                                                Find(Of Button)(f, "btnBandButtons").PerformClick()
@@ -83,11 +90,36 @@ Public Class DialogTests
                                        End Sub)
                  Assert.Equal("10.142", shown)
                  Assert.Equal("", afterRefusal)
-                 Assert.Equal({"Frequency value must be a decimal number < 450 Mhz", "Frequency value must be a decimal number < 450 Mhz"}, msgs)
+                 Assert.Equal({"Frequency value must be a decimal number < 450 Mhz", "Frequency value must be a decimal number < 450 Mhz", "Frequency value must be a decimal number < 450 Mhz"}, msgs)
                  Assert.Equal(10.141, MySettings.AnchorFreqPSK(4))
                  Assert.Equal(1296.5, MySettings.AnchorFreqPSK(14))
                  Assert.False(MySettings.BandbuttonsEnable(2))
                  Assert.True(MySettings.BandbuttonsEnable(3))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub RigSetupKeepsAnAnchorShownWithTheLocalDecimalComma()
+        OnUi(Sub()
+                 StartProgram()
+                 MySettings.AnchorFreqPSK(5) = 14.07
+                 Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                 Try
+                     Dim shown As String = ""
+                     Dim msgs = WithModals(Sub() Main.ConfigureToolStripMenuItem.PerformClick(),
+                                           Sub(f)
+                                               Dim psk20 = Find(Of TextBox)(f, "PSK20")
+                                               Raise(psk20, "OnLeave")
+                                               shown = psk20.Text
+                                               Find(Of Button)(f, "Button1").PerformClick()
+                                           End Sub)
+                     Assert.Empty(msgs)
+                     Assert.Equal("14,07", shown)
+                     Assert.Equal(14.07, MySettings.AnchorFreqPSK(5))
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = culture
+                 End Try
              End Sub)
     End Sub
 
@@ -108,17 +140,24 @@ Public Class DialogTests
                  Assert.Equal("N0CALL", shownCall)
                  Assert.Equal("Springfield", MySettings.QTH)
                  Dim cramped As String = ""
-                 WithModals(Sub() Main.mnuN3FJPConfig.PerformClick(),
+                 Main.N3FJPLog.AutoTab = False
+                 Dim autoTabAfterRefusal As Boolean = True
+                 Dim msgs = WithModals(Sub() Main.mnuN3FJPConfig.PerformClick(),
                             Sub(f)
                                 For Each name In {"txtPort", "btnOK", "btnCancel", "udDelay"}
                                     Dim c = Find(Of Control)(f, name)
                                     Dim r = f.RectangleToClient(c.Parent.RectangleToScreen(c.Bounds))
                                     If c.Width < 30 OrElse Not f.ClientRectangle.Contains(r) Then cramped &= name & " "
                                 Next
-                                Find(Of TextBox)(f, "txtPort").Text = "1234"
                                 Find(Of CheckBox)(f, "cbAutoTab").Checked = True
+                                Find(Of TextBox)(f, "txtPort").Text = ""
+                                Find(Of Button)(f, "btnOK").PerformClick()
+                                autoTabAfterRefusal = Main.N3FJPLog.AutoTab
+                                Find(Of TextBox)(f, "txtPort").Text = "1234"
                                 Find(Of Button)(f, "btnOK").PerformClick()
                             End Sub)
+                 Assert.Equal({"Port number must be an integer value"}, msgs)
+                 Assert.False(autoTabAfterRefusal)
                  Assert.Equal("", cramped)
                  Assert.Equal(1234, Main.N3FJPLog.Port)
                  Assert.True(Main.N3FJPLog.AutoTab)

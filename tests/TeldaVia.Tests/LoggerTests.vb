@@ -75,10 +75,13 @@ Public Class LoggerTests
                  AssertLoggerGot("<CONTROL>TXTENTRYRSTS</CONTROL><VALUE>599</VALUE>")
                  SendField("Bob", "TXTENTRYNAMER")
                  AssertLoggerGot("<CONTROL>TXTENTRYNAMER</CONTROL><VALUE>Bob</VALUE>")
-                 ' A clicked word, whole from the first letter of the buffer; a county of one to three words.
+                 ' A clicked word, whole from the first letter of the buffer and clicked on its own first letter; a county of one to three words.
                  Main.RXbuffer.Text = "W9XYZ Prince George County de"
                  ClickRxText(2)
                  Assert.Equal("W9XYZ", Main.mnuSelectedText.Text)
+                 Main.mnuCTXPopupText.Close()
+                 ClickRxText(6)
+                 Assert.Equal("Prince", Main.mnuSelectedText.Text)
                  Main.mnuCTXPopupText.Close()
                  ClickRxText(8)
                  Assert.True(Main.SendToCounty.Available)

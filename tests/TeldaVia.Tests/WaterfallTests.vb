@@ -40,6 +40,7 @@ Public Class WaterfallTests
                  Assert.Equal(views((before + 1) Mod 3) <> FrmWaterFall.EnuwfTYPE.FFT, wf.mmv.Visible)
                  wf.cboBandWidth.SelectedIndex = 2
                  Assert.Equal(1000, wf.mmv.wWidthFreq)
+                 Assert.Equal(Math.Max(wf.mm.wRxCarrier(0) - 500, 0), wf.mmv.wBaseFreq)
                  Assert.Equal(1000, MySettings.WaterFallWidth)
                  wf.cboFilter.SelectedIndex = 2
                  Assert.Equal(2, MySettings.FilterSelection)

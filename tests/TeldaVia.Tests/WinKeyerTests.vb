@@ -25,4 +25,26 @@ Public Class WinKeyerTests
              End Sub)
     End Sub
 
+    <Fact>
+    Sub AKeyerPortThatCannotBeOpenedLeavesTheKeyerOff()
+        OnUi(Sub()
+                 StartProgram()
+                 Dim wf = Main.Wf
+                 MySettings.TFSKCOMPort = "COM99"
+                 MySettings.WinKeyCOMPort = "COM99"
+                 Assert.Single(WithModals(Sub() wf.cboMode.SelectedIndex = 8))
+                 Assert.False(Main.IsTinyFSK)
+                 Main.AbortToolStripMenuItem.PerformClick()
+                 ' A sub channel opened in a keyed FSK mode decodes RTTY.
+                 wf.mnuChannel1.PerformClick()
+                 Assert.Equal("rtty-L", wf.mm.strMode(1))
+                 Main.frmChannels(0).Close()
+                 Assert.Single(WithModals(Sub() wf.cboMode.SelectedIndex = 9))
+                 Assert.False(Main.IsWinKey)
+                 wf.cboMode.SelectedIndex = 0
+                 MySettings.TFSKCOMPort = "NONE"
+                 MySettings.WinKeyCOMPort = "NONE"
+             End Sub)
+    End Sub
+
 End Class
