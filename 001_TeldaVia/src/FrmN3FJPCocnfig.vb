@@ -27,7 +27,7 @@ Public Class FrmN3FJPCocnfig
     ''' Settings are written only on OK. btnOK's DialogResult closes the form after this handler.
     ''' </summary>
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        ' Nothing is saved, and the dialog stays open, until the port is a whole number.
+        ' Nothing is saved, and the dialog does not return OK, until the port is a whole number.
         Dim port As Integer
         If Not Integer.TryParse(txtPort.Text, port) Then
             MessageBox.Show("Port number must be an integer value")

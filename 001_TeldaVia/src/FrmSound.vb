@@ -53,9 +53,10 @@ Public Class FrmSound
     End Sub
 
     Private Sub BtnAccept_Click(sender As Object, e As EventArgs) Handles btnAccept.Click
-        ' Nothing is saved, and the dialog stays open, until the three frequency boxes are numbers.
+        ' Nothing is saved, and the dialog does not return OK, until the three frequency boxes are
+        ' numbers.
         If Not IsNumeric(txtCenterFreq.Text) Or Not IsNumeric(txtWFStart.Text) Or Not IsNumeric(txtFSKMark.Text) Then
-            MessageBox.Show(Me, "Center frequency, waterfall start and FSK mark must be integer values")
+            MessageBox.Show("Center frequency, waterfall start and FSK mark must be integer values")
             DialogResult = DialogResult.None
             Return
         End If
