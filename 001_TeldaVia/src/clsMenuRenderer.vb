@@ -155,25 +155,21 @@ Public Class clsMenuRenderer
                 Dim bgRect As New Rectangle(3, 2, e.Item.Width - 6, e.Item.Height - 4)
                 Dim bgBrush As New LinearGradientBrush(bgRect, clrSelectedBG_White, _
                     clrSelectedBG_Header_Blue, LinearGradientMode.Vertical)
-                Dim bdrBrush As New SolidBrush(clrToolstripBtn_Border)
                 e.Graphics.FillRectangle(bgBrush, bgRect)
                 DrawRoundedRectangle(e.Graphics, bgRect.Left - 1, bgRect.Top - 1, _
                     bgRect.Width, bgRect.Height + 1, 4, clrToolstripBtn_Border)
                 DrawRoundedRectangle(e.Graphics, bgRect.Left - 2, bgRect.Top - 2, _
                    bgRect.Width + 2, bgRect.Height + 3, 4, White)
                 bgBrush.Dispose()
-                bdrBrush.Dispose()
                 e.Item.ForeColor = Color.Black ' Text color
             ElseIf e.Item.IsOnDropDown AndAlso e.Item.Selected Then
                 Dim bgRect As New Rectangle(4, 2, e.Item.Width - 6, e.Item.Height - 4)
                 Dim bgBrush As New LinearGradientBrush(bgRect, clrSelectedBG_White, _
                     clrSelectedBG_Blue, LinearGradientMode.Vertical)
-                Dim bdrBrush As New SolidBrush(clrSelectedBG_Border)
                 e.Graphics.FillRectangle(bgBrush, bgRect)
                 DrawRoundedRectangle(e.Graphics, bgRect.Left - 1, bgRect.Top - 1, _
                     bgRect.Width, bgRect.Height + 1, 6, clrSelectedBG_Border)
                 bgBrush.Dispose()
-                bdrBrush.Dispose()
                 e.Item.ForeColor = Color.Black ' Text color
             End If
 
@@ -182,14 +178,12 @@ Public Class clsMenuRenderer
                 Dim bgRect1 As New Rectangle(3, 2, e.Item.Width - 6, e.Item.Height - 4)
                 Dim bgBrush1 As New LinearGradientBrush(bgRect1, White, _
                     clrSelectedBG_Drop_Blue, LinearGradientMode.Vertical)
-                Dim bdrBrush1 As New SolidBrush(clrSelectedBG_Drop_Border)
                 e.Graphics.FillRectangle(bgBrush1, bgRect1)
                 DrawRoundedRectangle(e.Graphics, bgRect1.Left - 1, bgRect1.Top - 1, _
                     bgRect1.Width, bgRect1.Height + 1, 4, clrSelectedBG_Drop_Border)
                 DrawRoundedRectangle(e.Graphics, bgRect1.Left - 2, bgRect1.Top - 2, _
                    bgRect1.Width + 2, bgRect1.Height + 3, 4, White)
                 bgBrush1.Dispose()
-                bdrBrush1.Dispose()
                 e.Item.ForeColor = Color.Black ' Text color
             End If
         End If
