@@ -54,9 +54,9 @@ Public Class FrmSound
 
     Private Sub BtnAccept_Click(sender As Object, e As EventArgs) Handles btnAccept.Click
         ' Nothing is saved, and the dialog does not return OK, until the three frequency boxes are
-        ' numbers.
-        If Not IsNumeric(txtCenterFreq.Text) Or Not IsNumeric(txtWFStart.Text) Or Not IsNumeric(txtFSKMark.Text) Then
-            MessageBox.Show("Center frequency, waterfall start and FSK mark must be integer values")
+        ' numbers and the center frequency lies between 300 and 2500, as its Leave check asks.
+        If Not IsNumeric(txtCenterFreq.Text) OrElse CInt(txtCenterFreq.Text) < 300 OrElse CInt(txtCenterFreq.Text) > 2500 OrElse Not IsNumeric(txtWFStart.Text) OrElse Not IsNumeric(txtFSKMark.Text) Then
+            MessageBox.Show("Center frequency (300 to 2500), waterfall start and FSK mark must be integer values")
             DialogResult = DialogResult.None
             Return
         End If

@@ -23,7 +23,7 @@ Public Class DialogTests
                                 Find(Of TextBox)(f, "txtFSKMark").Text = "2125"
                                 Find(Of Button)(f, "btnAccept").PerformClick()
                             End Sub)
-                 Assert.Equal({"Center frequency, waterfall start and FSK mark must be integer values"}, msgs)
+                 Assert.Equal({"Center frequency (300 to 2500), waterfall start and FSK mark must be integer values"}, msgs)
                  Assert.Equal(2125, MySettings.FSKMark)
                  Assert.Equal("Stand-in Capture", listed)
                  Assert.Equal("Stand-in Capture", MySettings.DeviceInName)
