@@ -55,7 +55,7 @@ Public Class FrmSound
     Private Sub BtnAccept_Click(sender As Object, e As EventArgs) Handles btnAccept.Click
         ' Nothing is saved, and the dialog does not return OK, until the three frequency boxes are
         ' numbers and the center frequency lies between 300 and 2500, as its Leave check asks.
-        If Not IsNumeric(txtCenterFreq.Text) OrElse CInt(txtCenterFreq.Text) < 300 OrElse CInt(txtCenterFreq.Text) > 2500 OrElse Not IsNumeric(txtWFStart.Text) OrElse Not IsNumeric(txtFSKMark.Text) Then
+        If Not CenterFreqInRange() OrElse Not IsNumeric(txtWFStart.Text) OrElse Not IsNumeric(txtFSKMark.Text) Then
             MessageBox.Show("Center frequency (300 to 2500), waterfall start and FSK mark must be integer values")
             DialogResult = DialogResult.None
             Return
@@ -109,8 +109,12 @@ Public Class FrmSound
         MySettings.SoundConfigProps = pos
     End Sub
 
+    Private Function CenterFreqInRange() As Boolean
+        Return IsNumeric(txtCenterFreq.Text) AndAlso CInt(txtCenterFreq.Text) >= 300 AndAlso CInt(txtCenterFreq.Text) <= 2500
+    End Function
+
     Private Sub TxtCenterFreq_Leave(sender As Object, e As EventArgs) Handles txtCenterFreq.Leave
-        If Not IsNumeric(txtCenterFreq.Text) OrElse CInt(txtCenterFreq.Text) < 300 OrElse CInt(txtCenterFreq.Text) > 2500 Then
+        If Not CenterFreqInRange() Then
             MessageBox.Show("Frequency must be an integer value between 300 and 2500")
             txtCenterFreq.Focus()
         End If
