@@ -473,33 +473,16 @@ Public Class FrmWaterFall
     Private Sub SetWidth(wd As Integer)
 
         Select Case wd
-            Case 500
-                ' The 500, 1000 and 2000 Hz views start half their width below the carrier,
-                ' clamped at 0. At 2000 Hz a carrier at 1500 Hz shows 500 to 2500 Hz, and a
-                ' carrier at 800 Hz shows 0 to 2000 Hz.
-                Dim basefreq As Integer = mm.wRxCarrier(0) - 250
+            Case 500, 1000, 2000
+                ' The view starts half its width below the carrier, clamped at 0. At 2000 Hz a
+                ' carrier at 1500 Hz shows 500 to 2500 Hz, and a carrier at 800 Hz shows 0 to 2000 Hz.
+                Dim basefreq As Integer = mm.wRxCarrier(0) - wd \ 2
                 If basefreq < 0 Then basefreq = 0
-                mmv.wWidthFreq() = 500
-                mmw.wWidthFreq() = 500
+                mmv.wWidthFreq() = wd
+                mmw.wWidthFreq() = wd
                 mmv.wBaseFreq() = basefreq
                 mmw.wBaseFreq() = basefreq
-                MySettings.WaterFallWidth = 500
-            Case 1000
-                Dim basefreq As Integer = mm.wRxCarrier(0) - 500
-                If basefreq < 0 Then basefreq = 0
-                mmv.wWidthFreq() = 1000
-                mmw.wWidthFreq() = 1000
-                mmv.wBaseFreq() = basefreq
-                mmw.wBaseFreq() = basefreq
-                MySettings.WaterFallWidth = 1000
-            Case 2000
-                Dim basefreq As Integer = mm.wRxCarrier(0) - 1000
-                If basefreq < 0 Then basefreq = 0
-                mmv.wWidthFreq() = 2000
-                mmw.wWidthFreq() = 2000
-                mmv.wBaseFreq() = basefreq
-                mmw.wBaseFreq() = basefreq
-                MySettings.WaterFallWidth = 2000
+                MySettings.WaterFallWidth = wd
             ' Any width other than 500, 1000 or 2000 is shown as 3000 Hz from base 0.
             Case Else
                 Dim basefreq As Integer = 3000
