@@ -735,6 +735,9 @@ Public Class rigAPI
         ' Capabilities are loaded before rig_init. With AutoModes off, this fills the mode lists
         ' that ModeToString and SetMode rely on.
         DumpCaps()
+        ' A handle left by an open that stopped at a refused setting is freed before the next one
+        ' is made. It is kept until then, so calls made in between get Hamlib's error.
+        If Not fstate Then rig_cleanup(RIG_P)
         RIG_P = rig_init(Rig_Model)
 
         rig_set_debug(3)
