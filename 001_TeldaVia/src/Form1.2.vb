@@ -198,8 +198,8 @@ Partial Public Class Form1
 
     Private Sub EnableCAT(state As Boolean)
         If (state = True) Then
-            ' The rig object is created on the first enable and then reused by later open and
-            ' close calls.
+            ' The rig object is created with the form; should it be missing, the first enable
+            ' creates it. Later open and close calls reuse it.
             If (Rig Is Nothing) Then Rig = New rigapi.rigAPI(Application.ProductName)
             Rig.open()
         Else
