@@ -203,7 +203,7 @@ Partial Public Class Form1
             If (Rig Is Nothing) Then Rig = New rigapi.rigAPI(Application.ProductName)
             Rig.open()
         Else
-            Rig.close()
+            Rig?.close()
         End If
     End Sub
 

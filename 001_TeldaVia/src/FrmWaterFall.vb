@@ -914,7 +914,7 @@ Public Class FrmWaterFall
                 frequency = beatfrequency - newrxcar
             End If
 
-            Dim CurrentMode As String = Form1.N3FJPLog.GetMode()
+            Dim CurrentMode As String = Form1.N3FJPLog?.GetMode()
             Dim newfmt As String = (frequency / 1000000).ToString
 
             If Form1.N3FJPEnable Then
@@ -939,7 +939,7 @@ Public Class FrmWaterFall
             cboMode.SelectedIndex = cboMode.Items.Count - 1
         End If
 
-        cboMode.SelectedIndex = MySettings.DigitalMode
+        cboMode.SelectedIndex = Math.Min(MySettings.DigitalMode, cboMode.Items.Count - 1)
         mm.wTxCarrier = MySettings.TXFreq
         mm.wRxCarrier(0) = MySettings.RXFreq
         WfType = MySettings.WFType
