@@ -598,16 +598,16 @@ Public Class rigAPI
             SyncLock hamlibLock
                 If (RXVFO = &H1) Or (RXVFO = &H4000000) Then
                     If value = True Then
-                        rig_set_split_vfo(RIG_P, &H4000000, 1, &H2000000)
+                        rig_set_split_vfo(RIG_P, &H4000000, split_t.RIG_SPLIT_ON, &H2000000)
                     Else
-                        rig_set_split_vfo(RIG_P, &H4000000, 0, &H4000000)
+                        rig_set_split_vfo(RIG_P, &H4000000, split_t.RIG_SPLIT_OFF, &H4000000)
                     End If
 
                 ElseIf (RXVFO = &H2) Or (RXVFO = &H2000000) Then
                     If value = True Then
-                        rig_set_split_vfo(RIG_P, &H2000000, 1, &H4000000)
+                        rig_set_split_vfo(RIG_P, &H2000000, split_t.RIG_SPLIT_ON, &H4000000)
                     Else
-                        rig_set_split_vfo(RIG_P, &H2000000, 0, &H2)
+                        rig_set_split_vfo(RIG_P, &H2000000, split_t.RIG_SPLIT_OFF, &H2)
                     End If
 
                 End If
@@ -671,18 +671,16 @@ Public Class rigAPI
 
     Private Function rig_strrmode1(mode As RMode_t) As String
         Dim i As Integer
-        Dim msode As String
 
         ' Mode 0 exits without assigning a result, so the caller gets Nothing.
-        If CInt(mode) = 0 Then
+        If mode = RMode_t.RIG_MODE_NONE Then
 
             Exit Function
         End If
 
         ' mode must be in modes_t. Otherwise IndexOf gives -1 and modes(-1) throws.
         i = modes_t.IndexOf(mode)
-        msode = modes(i)
-        Return msode
+        Return modes(i)
     End Function
     ''' <summary>
     ''' fstate is cleared and the poll timer stopped before the handle is closed, so later ticks
@@ -750,7 +748,7 @@ Public Class rigAPI
             token = Rig_Port
         End If
         RIG_RESULT = rig_set_conf(RIG_P, tok_val, token)
-        If RIG_RESULT <> 0 Then
+        If RIG_RESULT <> RigError.OK Then
             'error condition
             System.Windows.Forms.MessageBox.Show("An error has occured setting the rig pathname")
             Return RIG_RESULT
@@ -764,7 +762,7 @@ Public Class rigAPI
                 ' The address is stored without a prefix, so "5E" is sent as "0x5E".
                 token = "0x" & Rig_CIVAddress
                 RIG_RESULT = rig_set_conf(RIG_P, tok_val, token)
-                If RIG_RESULT <> 0 Then
+                If RIG_RESULT <> RigError.OK Then
                     'error condition
                     System.Windows.Forms.MessageBox.Show("An error has occured setting the CIV address")
                     Return RIG_RESULT
@@ -773,7 +771,7 @@ Public Class rigAPI
             token = "serial_speed"
             tok_val = rig_token_lookup(RIG_P, token)
             RIG_RESULT = rig_set_conf(RIG_P, tok_val, Rig_SerialSpeed)
-            If RIG_RESULT <> 0 Then
+            If RIG_RESULT <> RigError.OK Then
                 'error condition
                 System.Windows.Forms.MessageBox.Show("An error has occured setting the serial speed")
                 Return RIG_RESULT
@@ -782,7 +780,7 @@ Public Class rigAPI
             token = "timeout"
             ' The value sent is always "500".
             RIG_RESULT = rig_set_conf(RIG_P, rig_token_lookup(RIG_P, token), "500")
-            If RIG_RESULT <> 0 Then
+            If RIG_RESULT <> RigError.OK Then
                 'error condition
                 System.Windows.Forms.MessageBox.Show("An error has occured setting the timeout")
                 Return RIG_RESULT
@@ -790,7 +788,7 @@ Public Class rigAPI
 
             token = "retry"
             RIG_RESULT = rig_set_conf(RIG_P, rig_token_lookup(RIG_P, token), Rig_Retry)
-            If RIG_RESULT <> 0 Then
+            If RIG_RESULT <> RigError.OK Then
                 'error condition
                 System.Windows.Forms.MessageBox.Show("An error has occured setting the retry count")
                 Return RIG_RESULT
@@ -800,7 +798,7 @@ Public Class rigAPI
             ' line up, so this mapping must be kept when editing either setting.
             token = "post_write_delay"
             RIG_RESULT = rig_set_conf(RIG_P, rig_token_lookup(RIG_P, token), Rig_Delay)
-            If RIG_RESULT <> 0 Then
+            If RIG_RESULT <> RigError.OK Then
                 'error condition
                 System.Windows.Forms.MessageBox.Show("An error has occured setting the write delay")
                 Return RIG_RESULT
@@ -808,7 +806,7 @@ Public Class rigAPI
 
             token = "write_delay"
             RIG_RESULT = rig_set_conf(RIG_P, rig_token_lookup(RIG_P, token), Rig_Pacing)
-            If RIG_RESULT <> 0 Then
+            If RIG_RESULT <> RigError.OK Then
                 'error condition
                 System.Windows.Forms.MessageBox.Show("An error has occured setting the pacing")
 
@@ -1235,19 +1233,15 @@ Public Class rigAPI
     ''' Sub receives the main values cached by the last poll, not a fresh read.
     ''' </summary>
     Sub VFOAA2VFOB()
-        Dim f = Rig_Frequency_Main
-        Dim md = Rig_Mode_Main
-        Rig_Frequency_Sub = f
-        Rig_Mode_Sub = md
+        Rig_Frequency_Sub = Rig_Frequency_Main
+        Rig_Mode_Sub = Rig_Mode_Main
     End Sub
     ''' <summary>
     ''' Sub values are the last ones set through this class, since they are never polled.
     ''' </summary>
     Sub VFOB2VFOA()
-        Dim f = Rig_Frequency_Sub
-        Dim md = Rig_Mode_Sub
-        Rig_Frequency_Main = f
-        Rig_Mode_Main = md
+        Rig_Frequency_Main = Rig_Frequency_Sub
+        Rig_Mode_Main = Rig_Mode_Sub
 
     End Sub
     Private Function RigGetInfo(_rig As IntPtr) As String
