@@ -81,18 +81,18 @@ Public Class FrmSound
             MySettings.RTTYDiddle = 1
         End If
 
-        Dim tempx As Integer = 0
+        Dim wfStart As Integer = 0
 
         ' A negative entry is stored as its absolute value, so -200 gives a start of 200 Hz.
-        tempx = Math.Abs(CInt(txtWFStart.Text))
-        MySettings.WFStart = tempx
+        wfStart = Math.Abs(CInt(txtWFStart.Text))
+        MySettings.WFStart = wfStart
         ' A start of 0 leaves the waterfall's base and width as they are.
         If MySettings.WFStart > 0 Then
             ' This keeps the top of the waterfall at 3000 Hz. With a start of 500, the width is
             ' capped at 2500.
-            Dim mx As Integer = 3000 - tempx
-            If Form1.Wf.mmv.wWidthFreq > mx Then Form1.Wf.mmv.wWidthFreq = mx
-            Form1.Wf.mmv.wBaseFreq = tempx
+            Dim maxWidth As Integer = 3000 - wfStart
+            If Form1.Wf.mmv.wWidthFreq > maxWidth Then Form1.Wf.mmv.wWidthFreq = maxWidth
+            Form1.Wf.mmv.wBaseFreq = wfStart
         End If
 
     End Sub
@@ -121,20 +121,19 @@ Public Class FrmSound
     End Sub
 
     Private Sub TxtWFStart_Leave(sender As Object, e As EventArgs) Handles txtWFStart.Leave
-        Dim tmpFreq As Boolean = False
+        Dim startValid As Boolean = False
         If IsNumeric(txtWFStart.Text) Then
             ' The check uses the absolute value, matching Accept, so -400 passes here.
             If Math.Abs(CInt(txtWFStart.Text)) > 500 Then
-                tmpFreq = False
+                startValid = False
             Else
-                tmpFreq = True
+                startValid = True
             End If
         Else
-            tmpFreq = False
+            startValid = False
         End If
-        If tmpFreq = False Then
-            Dim Msg As String = "Waterfall start frequency must be a numerical integer value between 0 and 500 Hz"
-            MessageBox.Show(Me, Msg)
+        If startValid = False Then
+            MessageBox.Show(Me, "Waterfall start frequency must be a numerical integer value between 0 and 500 Hz")
             txtWFStart.Focus()
         End If
     End Sub

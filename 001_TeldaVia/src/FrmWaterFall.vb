@@ -485,12 +485,12 @@ Public Class FrmWaterFall
                 MySettings.WaterFallWidth = wd
             ' Any width other than 500, 1000 or 2000 is shown as 3000 Hz from base 0.
             Case Else
-                Dim basefreq As Integer = 3000
-                mmv.wWidthFreq() = basefreq
-                mmw.wWidthFreq() = basefreq
+                Dim fullWidth As Integer = 3000
+                mmv.wWidthFreq() = fullWidth
+                mmw.wWidthFreq() = fullWidth
                 mmv.wBaseFreq() = 0
                 mmw.wBaseFreq() = 0
-                MySettings.WaterFallWidth = basefreq
+                MySettings.WaterFallWidth = fullWidth
         End Select
     End Sub
     Private Sub SetFilter(idx As Integer)
@@ -687,7 +687,7 @@ Public Class FrmWaterFall
     End Sub
 
 
-    Private Sub ToolStrip1_MouseDown(sender As Object, e As MouseEventArgs) Handles Label1.MouseDown
+    Private Sub Label1_MouseDown(sender As Object, e As MouseEventArgs) Handles Label1.MouseDown
         drag = True
         ' The offset between the cursor and the window's top-left corner is kept, so the window
         ' follows the cursor without jumping.
@@ -695,14 +695,14 @@ Public Class FrmWaterFall
         mousey = Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub ToolStrip1_MouseMove(sender As Object, e As MouseEventArgs) Handles Label1.MouseMove
+    Private Sub Label1_MouseMove(sender As Object, e As MouseEventArgs) Handles Label1.MouseMove
         If drag Then
             Me.Top = Cursor.Position.Y - mousey
             Me.Left = Cursor.Position.X - mousex
         End If
     End Sub
 
-    Private Sub ToolStrip1_MouseUp(sender As Object, e As MouseEventArgs) Handles Label1.MouseUp
+    Private Sub Label1_MouseUp(sender As Object, e As MouseEventArgs) Handles Label1.MouseUp
         If e.Button = MouseButtons.Left Then
             drag = False
             ' The new position is saved when the left button is released after dragging by Label1.
@@ -885,7 +885,7 @@ Public Class FrmWaterFall
     End Sub
 
     Private Sub TsFreqCenter_Click(sender As Object, e As EventArgs) Handles tsFreqCenter.Click
-        MySettings.FreqCenter = Not (MySettings.FreqCenter)
+        MySettings.FreqCenter = Not MySettings.FreqCenter
         tsFreqCenter.Checked = MySettings.FreqCenter
 
     End Sub
@@ -894,31 +894,31 @@ Public Class FrmWaterFall
         If MySettings.FreqCenter = True Then
             ' The offset runs from the clicked signal to the fixed centre frequency. For example,
             ' with a centre of 1500 Hz and a click at 1800 Hz, the offset is -300 Hz.
-            Dim newrxcar As Integer = MySettings.CenterFreq - e.wFreq
-            Dim beatfrequency As Double
+            Dim offset As Integer = MySettings.CenterFreq - e.wFreq
+            Dim dialHz As Double
             Dim frequency As Double
 
             If Form1.N3FJPEnable Then
                 ' The logger and the radio both report frequency as text in MHz, so the value is
                 ' scaled to Hz before the offset is applied.
-                beatfrequency = (Double.Parse(Form1.N3FJPLog.GetFrequency()) * 1000000)
+                dialHz = Double.Parse(Form1.N3FJPLog.GetFrequency()) * 1000000
             ElseIf Form1.RadioEnable Then
-                beatfrequency = (Double.Parse((Form1.lblFreq.Text)) * 1000000)
+                dialHz = Double.Parse(Form1.lblFreq.Text) * 1000000
             End If
             ' On LSB the offset is added to the radio frequency, and on USB it is subtracted. With
             ' the radio at 14.070000 MHz and an offset of -300 Hz, LSB gives 14,069,700 Hz and USB
             ' gives 14,070,300 Hz.
             If isLsb = True Then
-                frequency = beatfrequency + newrxcar
+                frequency = dialHz + offset
             Else
-                frequency = beatfrequency - newrxcar
+                frequency = dialHz - offset
             End If
 
             Dim CurrentMode As String = Form1.N3FJPLog?.GetMode()
-            Dim newfmt As String = (frequency / 1000000).ToString
+            Dim mhzText As String = (frequency / 1000000).ToString
 
             If Form1.N3FJPEnable Then
-                Form1.N3FJPLog.UpdateFrequency(newfmt)
+                Form1.N3FJPLog.UpdateFrequency(mhzText)
             ElseIf Form1.RadioEnable Then
                 Form1.Rig.SetFreq(frequency, 0)
             End If
@@ -1016,9 +1016,9 @@ Public Class FrmWaterFall
         tsRA.Checked = Not tsRA.Checked
         MySettings.WaterFallRadioFreq = tsRA.Checked
         If MySettings.WaterFallRadioFreq = True And Form1.RadioEnable Then
-            Dim lfout As Integer = CDbl(Form1.lblFreq.Text) * 1000000
-            mmv.dwFreqHz() = lfout
-            mmw.dwFreqHz() = lfout
+            Dim dialHz As Integer = CDbl(Form1.lblFreq.Text) * 1000000
+            mmv.dwFreqHz() = dialHz
+            mmw.dwFreqHz() = dialHz
         Else
             mmv.dwFreqHz() = 0
             mmw.dwFreqHz() = 0
@@ -1143,7 +1143,7 @@ Public Class FrmWaterFall
         SetFilter(idx)
     End Sub
 
-    Private Sub cboBandWidth_Click(sender As Object, e As EventArgs) Handles cboBandWidth.SelectedIndexChanged
+    Private Sub CboBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboBandWidth.SelectedIndexChanged
         Select Case cboBandWidth.SelectedIndex
             Case 0
                 SetWidth(3000)
