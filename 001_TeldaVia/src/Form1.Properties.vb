@@ -14,7 +14,7 @@ Partial Public Class Form1
     Private WithEvents LoggerClient As UdpClient
     Public Property Callsign As String
         Get
-            Callsign = _CallSign
+            Return _CallSign
         End Get
         Set(value As String)
             _CallSign = value
@@ -157,7 +157,6 @@ Partial Public Class Form1
             _NetworkIsAvailable = value
 
 
-            Dim IsEnabled As Boolean = value
             ' This menu item is visible only while the network is unavailable, and it is always
             ' shown in red.
             NetworkStatus.Visible = Not value
@@ -165,12 +164,11 @@ Partial Public Class Form1
 
             ' The reporter is started only when the network is up, reporting is enabled and it is
             ' not already active.
-            If IsEnabled AndAlso MySettings.Reporter_Enable = True And PSKReproter.isActive = False Then
+            If value AndAlso MySettings.Reporter_Enable = True And PSKReproter.isActive = False Then
                 If PSKReproter.Initilized(MySettings.Reporter_Hostname, MySettings.Reporter_Port) Then
 
                     ' The status message appears only when Initilized returns True.
-                    Dim message As String = PSKReproter.LastStatus
-                    MessageBox.Show(Me, message)
+                    MessageBox.Show(Me, PSKReproter.LastStatus)
                 End If
             End If
         End Set
@@ -197,10 +195,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub EnableCAT(state As Boolean)
-        If (state = True) Then
+        If state = True Then
             ' The rig object is created with the form; should it be missing, the first enable
             ' creates it. Later open and close calls reuse it.
-            If (Rig Is Nothing) Then Rig = New rigapi.rigAPI(Application.ProductName)
+            If Rig Is Nothing Then Rig = New rigapi.rigAPI(Application.ProductName)
             Rig.open()
         Else
             Rig?.close()

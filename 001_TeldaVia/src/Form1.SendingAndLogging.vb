@@ -104,7 +104,7 @@ Partial Public Class Form1
             ' A <FILE> tag replaces the whole macro text with the file contents. Text outside the
             ' file segments is not sent.
             If InStr(texttosendwithmacro, "<FILE>") <> 0 Then
-                Dim tmpsp As String = String.Empty
+                Dim fileText As String = String.Empty
                 Dim objReader As StreamReader = Nothing
 
                 Try
@@ -124,7 +124,7 @@ Partial Public Class Form1
                                 ' File lines are joined after the line-break conversion above has
                                 ' already run: with "}" for WinKey, else with CRLF, which reaches
                                 ' the sender as is.
-                                tmpsp = tmpsp & Line & If(IsWinKey, "}", vbCrLf)
+                                fileText = fileText & Line & If(IsWinKey, "}", vbCrLf)
                             Loop
 
                             objReader.Close()
@@ -136,7 +136,7 @@ Partial Public Class Form1
                     msg.ShowDialog(Me)
                 End Try
 
-                texttosendwithmacro = tmpsp
+                texttosendwithmacro = fileText
             End If
 
             ' An unreadable file leaves the text empty, so nothing is displayed or sent.
@@ -158,18 +158,18 @@ Partial Public Class Form1
                     Next
                 Else
                     Dim i As Integer
-                    Dim sComplete As Byte()
+                    Dim asciiBytes As Byte()
                     ' Serial devices get upper-case ASCII, one byte at a time. At 100 ms per byte,
                     ' a 100-character WinKey macro keeps this loop running for about 10 s. At 50
                     ' ms per byte, TinyFSK takes about 5 s.
-                    sComplete = System.Text.Encoding.ASCII.GetBytes(texttosendwithmacro.ToUpper)
+                    asciiBytes = System.Text.Encoding.ASCII.GetBytes(texttosendwithmacro.ToUpper)
                     Try
-                        For Each CComplete As Byte In sComplete
+                        For Each CComplete As Byte In asciiBytes
                             If IsTinyFSK Then
-                                TinyFSK.Write(sComplete, i, 1)
+                                TinyFSK.Write(asciiBytes, i, 1)
                                 Thread.Sleep(50)
                             Else
-                                WinKey.Write(sComplete, i, 1)
+                                WinKey.Write(asciiBytes, i, 1)
                                 Thread.Sleep(100)
                             End If
 
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     Queue_Char(CUShort(Code))
                 End If
             Else
-                If (Code = 13) Then
+                If Code = 13 Then
                     If IsTinyFSK And TinyFSK IsNot Nothing Then
                         TinyFSK.Write(New Byte() {13, 10}, 0, 2)
                     ElseIf IsWinKey And WinKey IsNot Nothing Then
@@ -316,8 +316,7 @@ Partial Public Class Form1
                 box.SelectionStart = start
                 box.SelectionLength = [end] - start
 
-                Dim s As String = box.SelectedText
-                mnuQTCText.Text = s
+                mnuQTCText.Text = box.SelectedText
                 ' Clears the selection again so the chosen line does not stay highlighted.
                 box.SelectionStart = 0
                 box.SelectionLength = 0
@@ -404,10 +403,10 @@ Partial Public Class Form1
                 Next
                 If [End] >= Start Then
                     wordtext(0) = Trim(Mid(t, Start, [End] - Start - 1)).Replace(vbCr, "").Replace(vbLf, "")
-                    Dim sind As Integer = InStr(([End] + 1), t, " ")
-                    wordtext(1) = Trim(Mid(t, [End], sind - [End] + 1)).Replace(vbCr, "").Replace(vbLf, "")
-                    Dim sind1 As Integer = InStr(sind + 1, t, " ")
-                    wordtext(2) = Trim(Mid(t, sind + 1, sind1 - sind)).Replace(vbCr, "").Replace(vbLf, "")
+                    Dim firstSpace As Integer = InStr([End] + 1, t, " ")
+                    wordtext(1) = Trim(Mid(t, [End], firstSpace - [End] + 1)).Replace(vbCr, "").Replace(vbLf, "")
+                    Dim secondSpace As Integer = InStr(firstSpace + 1, t, " ")
+                    wordtext(2) = Trim(Mid(t, firstSpace + 1, secondSpace - firstSpace)).Replace(vbCr, "").Replace(vbLf, "")
                 End If
             End If
 
@@ -439,8 +438,6 @@ Partial Public Class Form1
 
                                             End If
                                         Next
-
-                                        Dim test As String = currentlist(0)
 
                                     End Sub))
 
@@ -566,8 +563,8 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub SendToName(data As Object)
-        OpName = CStr(data)
+    Private Sub SendToName(data As String)
+        OpName = data
         If N3FJPLog.Enabled Then
             ' The logger gets the menu text in its original case, while OpName holds the
             ' upper-cased copy.

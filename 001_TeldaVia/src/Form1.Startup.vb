@@ -545,8 +545,8 @@ Partial Public Class Form1
         ' Personal details are asked for before anything else uses the callsign when none is
         ' saved.
         If MySettings.Callsign = "" Then
-            Dim objclsInfo As New FrmPersonal
-            objclsInfo.ShowDialog()
+            Dim personalForm As New FrmPersonal
+            personalForm.ShowDialog()
 
         End If
         Dim args() As String
@@ -610,15 +610,15 @@ Partial Public Class Form1
 
             ' A saved port that is no longer present, and is not NONE, EXTFSK or EXTFSK64, is
             ' reset to NONE.
-            Dim Ret As Integer = cports.IndexOf(MySettings.COMPort)
-            If Ret < 0 Then MySettings.COMPort = "NONE"
+            Dim portIndex As Integer = cports.IndexOf(MySettings.COMPort)
+            If portIndex < 0 Then MySettings.COMPort = "NONE"
 
-            Ret = cports.IndexOf(MySettings.TFSKCOMPort)
+            portIndex = cports.IndexOf(MySettings.TFSKCOMPort)
 
-            If Ret < 0 Then MySettings.TFSKCOMPort = "NONE"
+            If portIndex < 0 Then MySettings.TFSKCOMPort = "NONE"
 
-            Ret = cports.IndexOf(MySettings.WinKeyCOMPort)
-            If Ret < 0 Then MySettings.WinKeyCOMPort = "NONE"
+            portIndex = cports.IndexOf(MySettings.WinKeyCOMPort)
+            If portIndex < 0 Then MySettings.WinKeyCOMPort = "NONE"
 
             Me.TopMost = MySettings.TopMost
             mnuTopMost.Checked = MySettings.TopMost
@@ -626,13 +626,13 @@ Partial Public Class Form1
 
             If MySettings.WFStart > 0 Then
 
-                Dim mStart As Integer = MySettings.WFStart
+                Dim waterfallStart As Integer = MySettings.WFStart
                 ' Width is clamped so base plus width stays at or under 3000 Hz. Example: WFStart
                 ' 500 allows a width of at most 2500.
-                Dim tst As Integer = 3000 - mStart
+                Dim maxWidth As Integer = 3000 - waterfallStart
 
-                If Wf.mmv.wWidthFreq > tst Then Wf.mmv.wWidthFreq = tst
-                Wf.mmv.wBaseFreq = mStart
+                If Wf.mmv.wWidthFreq > maxWidth Then Wf.mmv.wWidthFreq = maxWidth
+                Wf.mmv.wBaseFreq = waterfallStart
 
             End If
 
@@ -679,8 +679,8 @@ Partial Public Class Form1
         Dim outdevice As String = Sound.OutputDeviceIndex(MySettings.DevicOutName).ToString
 
 
-        Dim p1 As Integer = CType(MySettings.ComPortRTS, Integer)
-        Dim p2 As Integer = CType(MySettings.ComPortDTR, Integer)
+        Dim rtsLine As Integer = CType(MySettings.ComPortRTS, Integer)
+        Dim dtrLine As Integer = CType(MySettings.ComPortDTR, Integer)
         ' Devices are found by stored name and passed as "in,out" indexes, for example "2,0".
         Dim SoundID As String = indevice & "," & outdevice
 
@@ -688,8 +688,8 @@ Partial Public Class Form1
         Wf.mm.strPTTPort = MySettings.COMPort
         ' Math.Abs turns -1, the integer VB gives for True, into 1, so each PTT line flag is 0 or
         ' 1.
-        Wf.mm.set_bPTTLines(0, Math.Abs(p1))
-        Wf.mm.set_bPTTLines(1, Math.Abs(p2))
+        Wf.mm.set_bPTTLines(0, Math.Abs(rtsLine))
+        Wf.mm.set_bPTTLines(1, Math.Abs(dtrLine))
         Wf.mm.wAFCLevel = CType(MySettings.AFCLevel, Short)
         Wf.mm.wAFCWidth = CType(MySettings.AFCWidth, Short)
         Wf.mm.bCOMFSKINV = MySettings.FSKInvert
@@ -792,7 +792,7 @@ Partial Public Class Form1
 
 
         For Each check_item As ToolStripItem In mnu.DropDownItems
-            If TypeOf (check_item) Is ToolStripMenuItem Then
+            If TypeOf check_item Is ToolStripMenuItem Then
                 Dim mnuitem As ToolStripMenuItem = TryCast(check_item, ToolStripMenuItem)
                 ' Matching by name leaves exactly one item checked, and its Tag, which must be an
                 ' integer, becomes the saved bank.
