@@ -134,7 +134,7 @@ Public Class FrmRigSetup
     ''' This one handler validates every listed box when focus leaves it. A bad value is cleared,
     ''' reported, and focus is sent back so the user must enter it again.
     ''' </summary>
-    Private Sub TextBox1_Leave(sender As Object, e As EventArgs) Handles PSK160.Leave,
+    Private Sub AnchorFreq_Leave(sender As Object, e As EventArgs) Handles PSK160.Leave,
               PSK80.Leave,
               PSK60.Leave,
               PSK40.Leave,

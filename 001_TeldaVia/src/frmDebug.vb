@@ -69,7 +69,7 @@ Public Class FrmDebug
         End Function
     End Class
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
+    Private Sub BtnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
         'COPY BUTTON ***********
         ' Both formats in one data object: a second SetText would replace the first.
         Dim report As New DataObject
@@ -85,14 +85,14 @@ Public Class FrmDebug
     ''' </summary>
     Private Function FormatBytes(bytes As Long) As String
         Dim output As String
-        If (bytes < 1000L) Then
-            output = (bytes & "B")
-        ElseIf (bytes < 1000000L) Then
-            output = (FormatNumber((bytes / 1024.0), 2) & "KB")
-        ElseIf (bytes < 1000000000L) Then
-            output = (FormatNumber((bytes / 1048576.0), 2) & "MB")
+        If bytes < 1000L Then
+            output = bytes & "B"
+        ElseIf bytes < 1000000L Then
+            output = FormatNumber(bytes / 1024.0, 2) & "KB"
+        ElseIf bytes < 1000000000L Then
+            output = FormatNumber(bytes / 1048576.0, 2) & "MB"
         Else
-            output = (FormatNumber((bytes / 1073741824.0), 2) & "GB")
+            output = FormatNumber(bytes / 1073741824.0, 2) & "GB"
         End If
 
         Return output
